@@ -490,5 +490,38 @@ namespace Eureka
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
 		[DispId(124)]
 		public virtual extern int GetEurekaSystemMetrics(int nIndex);
+
+		// The events of the source interface; subscribing advises a sink on the object's connection point.
+		public virtual extern event IEurekaApplicationEvents_OnConnectEventHandler OnConnect;
+		public virtual extern event IEurekaApplicationEvents_OnQuitEventHandler OnQuit;
+		public virtual extern event IEurekaApplicationEvents_OnCommandEventHandler OnCommand;
+		public virtual extern event IEurekaApplicationEvents_OnUpdateCommandUIEventHandler OnUpdateCommandUI;
+		public virtual extern event IEurekaApplicationEvents_OnDisconnectEventHandler OnDisconnect;
+		public virtual extern event IEurekaApplicationEvents_OnOpenProjectEventHandler OnOpenProject;
+		public virtual extern event IEurekaApplicationEvents_OnCloseProjectEventHandler OnCloseProject;
+		public virtual extern event IEurekaApplicationEvents_OnCollisionEventHandler OnCollision;
+		public virtual extern event IEurekaApplicationEvents_OnNewProjectEventHandler OnNewProject;
+		public virtual extern event IEurekaApplicationEvents_OnRestartEventHandler OnRestart;
+		public virtual extern event IEurekaApplicationEvents_OnSimulationEndEventHandler OnSimulationEnd;
+		public virtual extern event IEurekaApplicationEvents_OnStartMaterialRemovalEventHandler OnStartMaterialRemoval;
+		public virtual extern event IEurekaApplicationEvents_OnEndMaterialRemovalEventHandler OnEndMaterialRemoval;
+		public virtual extern event IEurekaApplicationEvents_OnSimulationRunningEventHandler OnSimulationRunning;
+		public virtual extern event IEurekaApplicationEvents_OnECamEventEventHandler OnECamEvent;
+		public virtual extern event IEurekaApplicationEvents_OnInitMenuEventHandler OnInitMenu;
+		public virtual extern event IEurekaApplicationEvents_OnIdleEventHandler OnIdle;
+		public virtual extern event IEurekaApplicationEvents_OnDigitizer3DEventHandler OnDigitizer3D;
+		public virtual extern event IEurekaApplicationEvents_OnApplicationReadyEventHandler OnApplicationReady;
+		public virtual extern event IEurekaApplicationEvents_OnSaveProjectEventHandler OnSaveProject;
+		public virtual extern event IEurekaApplicationEvents_OnProgressEventHandler OnProgress;
+		public virtual extern event IEurekaApplicationEvents_OnPostProcSaveEventHandler OnPostProcSave;
+		public virtual extern event IEurekaApplicationEvents_OnControllerFileLoadedEventHandler OnControllerFileLoaded;
+		public virtual extern event IEurekaApplicationEvents_OnUserOptionEventHandler OnUserOption;
+		public virtual extern event IEurekaApplicationEvents_OnSaveBackupEventHandler OnSaveBackup;
+		public virtual extern event IEurekaApplicationEvents_OnLogMessageEventHandler OnLogMessage;
+		public virtual extern event IEurekaApplicationEvents_OnExportReportEventHandler OnExportReport;
+		public virtual extern event IEurekaApplicationEvents_OnAllowFuncEventHandler OnAllowFunc;
+		public virtual extern event IEurekaApplicationEvents_OnSimulationTickEventHandler OnSimulationTick;
+		public virtual extern event IEurekaApplicationEvents_OnPlayListEventEventHandler OnPlayListEvent;
+		public virtual extern event IEurekaApplicationEvents_OnInitToolBarEventHandler OnInitToolBar;
 	}
 }

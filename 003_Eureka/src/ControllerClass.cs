@@ -470,5 +470,42 @@ namespace Eureka
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispId(115)]
         public virtual extern void InitializeEvent([MarshalAs(UnmanagedType.BStr)] string eventName, bool Value);
+
+        // The events of the source interface; subscribing advises a sink on the object's connection point.
+        public virtual extern event IEurekaControllerEvents_OnLineExecutedEventHandler OnLineExecuted;
+        public virtual extern event IEurekaControllerEvents_OnRestartEventHandler OnRestart;
+        public virtual extern event IEurekaControllerEvents_OnToolChangedEventHandler OnToolChanged;
+        public virtual extern event IEurekaControllerEvents_OnActivateLengthCompensationEventHandler OnActivateLengthCompensation;
+        public virtual extern event IEurekaControllerEvents_OnActivateRadiusCompensationEventHandler OnActivateRadiusCompensation;
+        public virtual extern event IEurekaControllerEvents_OnSpindleChangedEventHandler OnSpindleChanged;
+        public virtual extern event IEurekaControllerEvents_OnPostProcBeginFileEventHandler OnPostProcBeginFile;
+        public virtual extern event IEurekaControllerEvents_OnPostProcEndFileEventHandler OnPostProcEndFile;
+        public virtual extern event IEurekaControllerEvents_OnPostProcInsertEventHandler OnPostProcInsert;
+        public virtual extern event IEurekaControllerEvents_OnEndEventHandler OnEnd;
+        public virtual extern event IEurekaControllerEvents_OnPostProcFileSavedEventHandler OnPostProcFileSaved;
+        public virtual extern event IEurekaControllerEvents_OnPostProcStartSavingOutputEventHandler OnPostProcStartSavingOutput;
+        public virtual extern event IEurekaControllerEvents_OnPostProcEndSavingOutputEventHandler OnPostProcEndSavingOutput;
+        public virtual extern event IEurekaControllerEvents_OnCoolingChangedEventHandler OnCoolingChanged;
+        public virtual extern event IEurekaControllerEvents_OnCallSubEventHandler OnCallSub;
+        public virtual extern event IEurekaControllerEvents_OnFeedrateChangedEventHandler OnFeedrateChanged;
+        public virtual extern event IEurekaControllerEvents_OnPostProcGohomeEventHandler OnPostProcGohome;
+        public virtual extern event IEurekaControllerEvents_OnPostProcPPrintEventHandler OnPostProcPPrint;
+        public virtual extern event IEurekaControllerEvents_OnPostProcBreakEventHandler OnPostProcBreak;
+        public virtual extern event IEurekaControllerEvents_OnPostProcBeforeSaveOutputEventHandler OnPostProcBeforeSaveOutput;
+        public virtual extern event IEurekaControllerEvents_OnParseLineEventHandler OnParseLine;
+        public virtual extern event IEurekaControllerEvents_OnPostProcProbeEventHandler OnPostProcProbe;
+        public virtual extern event IEurekaControllerEvents_OnPostProcTorchEventHandler OnPostProcTorch;
+        public virtual extern event IEurekaControllerEvents_OnCurrentRobotObjectFrameChangedEventHandler OnCurrentRobotObjectFrameChanged;
+        public virtual extern event IEurekaControllerEvents_OnCurrentRobotToolFrameChangedEventHandler OnCurrentRobotToolFrameChanged;
+        public virtual extern event IEurekaControllerEvents_OnPostProcWavelingEventHandler OnPostProcWaveling;
+        public virtual extern event IEurekaControllerEvents_OnBeginSequenceEventHandler OnBeginSequence;
+        public virtual extern event IEurekaControllerEvents_OnEndSequenceEventHandler OnEndSequence;
+        public virtual extern event IEurekaControllerEvents_OnPostProcTransEventHandler OnPostProcTrans;
+        public virtual extern event IEurekaControllerEvents_OnCommentEventHandler OnComment;
+        public virtual extern event IEurekaControllerEvents_OnNozzleChangedEventHandler OnNozzleChanged;
+        public virtual extern event IEurekaControllerEvents_OnPostProcTlcorEventHandler OnPostProcTlcor;
+        public virtual extern event IEurekaControllerEvents_OnPostProcCutcomEventHandler OnPostProcCutcom;
+        public virtual extern event IEurekaControllerEvents_OnPostProcDelayEventHandler OnPostProcDelay;
+        public virtual extern event IEurekaControllerEvents_OnPostProcCsysEventHandler OnPostProcCsys;
     }
 }
