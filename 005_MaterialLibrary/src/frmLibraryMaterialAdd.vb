@@ -33,7 +33,18 @@ Public Class frmLibraryMaterialAdd
         If translator.Exists Then
             FormTitleAdd = translator.TranslateSingleValue("FormTitle-Add")
             FormTitleEdit = translator.TranslateSingleValue("FormTitle-Edit")
-{tr}
+            LabelClass.Text = translator.TranslateSingleValue("LabelClass.Text")
+            LabelCommonName.Text = translator.TranslateSingleValue("LabelCommonName.Text")
+            LabelUnifiedNumber.Text = translator.TranslateSingleValue("LabelUnifiedNumber.Text")
+            LabelASTMNumber.Text = translator.TranslateSingleValue("LabelASTMNumber.Text")
+            LabelSAENumber.Text = translator.TranslateSingleValue("LabelSAENumber.Text")
+            LabelMaterialName5.Text = translator.TranslateSingleValue("LabelMaterialName5.Text")
+            LabelMaterialName6.Text = translator.TranslateSingleValue("LabelMaterialName6.Text")
+            LabelMaterialName7.Text = translator.TranslateSingleValue("LabelMaterialName7.Text")
+            LabelMaterialName8.Text = translator.TranslateSingleValue("LabelMaterialName8.Text")
+            LabelMaterialName9.Text = translator.TranslateSingleValue("LabelMaterialName9.Text")
+            LabelMaterialName10.Text = translator.TranslateSingleValue("LabelMaterialName10.Text")
+            LabelDesc.Text = translator.TranslateSingleValue("LabelDesc.Text")
             btnSave.Text = translator.TranslateSingleValue("btnSave.Text")
             btnCancel.Text = translator.TranslateSingleValue("btnCancel.Text")
             MessageWarningBlankName = translator.TranslateSingleValue("MessageWarningBlankName")
@@ -56,7 +67,17 @@ Public Class frmLibraryMaterialAdd
         If materialID > 0 Then
             Dim material As MaterialLibraryManageObject = New MaterialService().GetMaterial(materialID)
             classID = material.MaterialClassID
-{load}
+            txtCommonName.Text = material.CommonName
+            txtUnifiedNumber.Text = material.UnifiedNumber
+            txtASTMNumber.Text = material.ASTM
+            txtSAEName.Text = material.SAE
+            txtMaterialName5.Text = material.MaterialName5
+            txtMaterialName6.Text = material.MaterialName6
+            txtMaterialName7.Text = material.MaterialName7
+            txtMaterialName8.Text = material.MaterialName8
+            txtMaterialName9.Text = material.MaterialName9
+            txtMaterialName10.Text = material.MaterialName10
+            txtDescription.Text = material.Description
         End If
         If classID > 0 Then cboClass.SelectedValue = classID
     End Sub
@@ -75,7 +96,17 @@ Public Class frmLibraryMaterialAdd
         Dim material As New MaterialLibraryManageObject()
         material.MaterialID = materialID
         material.MaterialClassID = CInt(cboClass.SelectedValue)
-{save}
+        material.CommonName = txtCommonName.Text
+        material.UnifiedNumber = txtUnifiedNumber.Text
+        material.ASTM = txtASTMNumber.Text
+        material.SAE = txtSAEName.Text
+        material.MaterialName5 = txtMaterialName5.Text
+        material.MaterialName6 = txtMaterialName6.Text
+        material.MaterialName7 = txtMaterialName7.Text
+        material.MaterialName8 = txtMaterialName8.Text
+        material.MaterialName9 = txtMaterialName9.Text
+        material.MaterialName10 = txtMaterialName10.Text
+        material.Description = txtDescription.Text
 
         ' Material ID 0 adds a new material; any other ID updates that material.
         If materialID = 0 Then
