@@ -11,8 +11,6 @@ Namespace Global.System.Data.OleDb
 
     ''' <summary>A connection to one database file.</summary>
     Friend Class OleDbConnection
-        Implements IDisposable
-
         Friend ReadOnly Sqlite As SQLiteConnection
 
         ''' <param name="connectionString">Provider=...;Data Source='path'; only the path is used.</param>
@@ -23,10 +21,6 @@ Namespace Global.System.Data.OleDb
             builder.DataSource = CStr(parts("Data Source"))
             builder.FailIfMissing = True ' the file must exist, as with the Access engine
             Sqlite = New SQLiteConnection(builder.ConnectionString)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Sqlite.Dispose()
         End Sub
     End Class
 

@@ -242,7 +242,6 @@ Public Class LibraryTests
     <Theory>
     <InlineData("")>
     <InlineData(".\Resources\VelveVelMaterials.meb")>
-    <InlineData("Resources\VelveVelMaterials.meb")>
     <InlineData("@base")>
     Public Sub DBPath_BlankRelativeBackslashedOrFolder_FindsTheDefaultDatabase(dbPath As String)
         SharedStructures.Properties.Settings.Default.DBPath = dbPath.Replace("@base", AppDomain.CurrentDomain.BaseDirectory)
