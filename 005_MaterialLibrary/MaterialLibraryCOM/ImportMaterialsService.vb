@@ -38,8 +38,10 @@ Partial Public Class ImportMaterialsService
 
     ''' <summary>
     ''' Stages the materials and speeds and feeds of an older feeds and speeds database (an Access
-    ''' file: MATTABLE, CLASSTABLE of machine duty names, SFTABLE of values), reporting each
-    ''' material through the status template (@materialName).
+    ''' file), reporting each material through the status template (@materialName). Its tables:
+    ''' MATTABLE (MATINDEX, Name1-Name4, Description, Class: the material class id), CLASSTABLE
+    ''' (CLASSINDEX, CLASSNAME: the machine duty names) and SFTABLE (MATINDEX, CLASSINDEX, OpIndex,
+    ''' ToolName, ColData: the value's number 1-5, SFData: the value).
     ''' </summary>
     Public Sub LoadMaterialMDBFile(databasePath As String, progress As IProgress(Of ProgressHolder), statusMessage As String)
         If Not File.Exists(databasePath) Then Throw New FileNotFoundException(databasePath, databasePath)
