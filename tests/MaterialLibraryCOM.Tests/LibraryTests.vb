@@ -208,7 +208,8 @@ Public Class LibraryTests
         Assert.Equal(1L, Value("SELECT COUNT(*) FROM Material WHERE CommonName = '1018 Steel'"))
         Assert.Equal(1L, Value("SELECT COUNT(*) FROM MaterialSpeedFeed WHERE MaterialID = 1"))
         Assert.Equal(650.0, Value("SELECT Value1 FROM MaterialSpeedFeed WHERE MaterialID = 1"))
-        Assert.Null(New MaterialService().GetMaterial(brass + 1))
+        ' the failed material left nothing behind
+        Assert.Equal(0L, Value("SELECT COUNT(*) FROM Material WHERE CommonName = 'Titanium'"))
 
         ImportMaterialsService.DeletePreviousImportData()
         Assert.Equal(0, ImportMaterialsService.MaterialToImportCount())
