@@ -84,7 +84,7 @@ namespace CWActivationUI
             ManualStep4.Text = GetPropertyValue("LBL_MANUAL_DIALOG_STEP4");
             ManualUsername.Text = GetPropertyValue("LBL_MANUAL_DIALOG_USERNAME");
             ManualEmail.Text = GetPropertyValue("LBL_MANUAL_DIALOG_EMAIL");
-            CamworksEmail.Text = GetPropertyValue("LBL_CAMWORKS_EMAIL");
+            CamworksEmail.Text = GetPropertyValue("LBL_SYVALIA_EMAIL");
             btnHelp.Text = GetPropertyValue("BTN_LBL_ABOUT");
             btnOpen.Text = GetPropertyValue("BTN_LBL_OPEN");
             btnSave.Text = GetPropertyValue("BTN_LBL_SAVE");

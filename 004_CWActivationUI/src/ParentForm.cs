@@ -40,6 +40,8 @@ namespace CWActivationUI
             this.isServer = isServer;
             this.dialogueState = state;
             this.productName = productName;
+            this.x = x;
+            this.y = y;
             this.productModel = new Product(state);
             this.KeyPreview = true;
             InitializeComponent();

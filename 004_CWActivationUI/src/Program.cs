@@ -71,7 +71,7 @@ namespace CWActivationUI
                 // deactivation.
                 Application.Run(new ManualActivation(Int16.Parse(args[1]) == 1 ? State.ACTIVATION_STATE : State.DEACTIVATION_STATE,
                              Boolean.Parse(args[2]), args[3],
-                             Int32.Parse(args[4]), Int32.Parse(args[5]), null));
+                             Int32.Parse(args[4]), Int32.Parse(args[5]), new System.Collections.Generic.HashSet<string>()));
             }
         }
     }

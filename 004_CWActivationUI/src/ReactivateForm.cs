@@ -218,12 +218,12 @@ namespace CWActivationUI
                 object val = ((DataGridViewCheckBoxCell)row.Cells["chk"]).Value;
                 if (val != null && (bool)val)
                 {
-                    // Online mode skips rows whose activation ID reports state 2. Offline mode
-                    // takes every checked row. One web API state query is made per checked row
-                    // each time this runs, and it runs on every selection change, agreement toggle
-                    // and checkbox click.
-                    if (radioOnline.Checked && webapi.GetActivationIDState(isServer, row.Cells[4].Value.ToString()) != 2)
-                    {//state active = 2
+                    // Online mode skips rows whose activation ID is already active up to this
+                    // machine's limit. Offline mode takes every checked row. One web API state
+                    // query is made per checked row each time this runs, and it runs on every
+                    // selection change, agreement toggle and checkbox click.
+                    if (radioOnline.Checked && webapi.GetActivationIDState(isServer, row.Cells[4].Value.ToString()) != APISTATUS.REACHED_TO_MACHINE_ACTIVATED_LIMIT)
+                    {
                         activationIds.Add(row.Cells[4].Value.ToString());
                     }
                     if (radioOffline.Checked)

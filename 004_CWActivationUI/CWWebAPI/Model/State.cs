@@ -1,0 +1,21 @@
+namespace CWWebAPI.Model
+{
+    /// <summary>
+    /// The dialog states. The _STATE names Program passes share their values with the names
+    /// ManualActivation switches on.
+    /// </summary>
+    public enum State
+    {
+        InitialState,
+        DemoDialog,
+        ACTIVATION,
+        DEACTIVATION,
+        REACTIVATION,
+        MANAGELOCALLINCESES_STATE,
+        TETSCONNECTION_STATE,
+        RA,
+        ACTIVATION_STATE = ACTIVATION,
+        DEACTIVATION_STATE = DEACTIVATION,
+        REACTIVATION_STATE = REACTIVATION,
+    }
+}
