@@ -13,5 +13,6 @@ namespace CWWebAPI
         APISTATUS DeactivateAllProduct(bool isServer, string productName, List<string> activationIds);
         APISTATUS ActiavteProducts(bool isServer, List<string> activationIds, string userName, string email, State state, Product product, string productName);
         APISTATUS GetActivationIDState(bool isServer, string activationId);
+        APISTATUS TestLicenseServer(bool isServer);
     }
 }

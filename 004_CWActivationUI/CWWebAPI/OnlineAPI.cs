@@ -74,6 +74,17 @@ namespace CWWebAPI
         }
 
         /// <summary>
+        /// SUCCESS when the licence server answers; WEB_ERROR, with the refusal kept for
+        /// GetLastError, when it does not.
+        /// </summary>
+        public APISTATUS TestLicenseServer(bool isServer)
+        {
+            if (Refused(server.Connect(isServer)))
+                return APISTATUS.WEB_ERROR;
+            return APISTATUS.SUCCESS;
+        }
+
+        /// <summary>
         /// REACHED_TO_MACHINE_ACTIVATED_LIMIT when this machine already holds the id activated.
         /// </summary>
         public APISTATUS GetActivationIDState(bool isServer, string activationId)

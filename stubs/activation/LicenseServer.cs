@@ -36,6 +36,14 @@ namespace LicensingStandIn
         }
 
         /// <summary>
+        /// Opens a connection to the licence server; refuses.
+        /// </summary>
+        public Refusal Connect(bool isServer)
+        {
+            return Unreachable();
+        }
+
+        /// <summary>
         /// Adds the products the activation id entitles to (product, version, expiry, activation
         /// id, state) to products; refuses instead.
         /// </summary>
