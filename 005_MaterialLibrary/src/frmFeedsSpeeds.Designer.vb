@@ -124,7 +124,7 @@ Partial Class frmFeedsSpeeds
         Me.dgSpeedsFeeds.MultiSelect = False
         Me.dgSpeedsFeeds.Name = "dgSpeedsFeeds"
         Me.dgSpeedsFeeds.RowHeadersVisible = False
-        Me.dgSpeedsFeeds.Size = New System.Drawing.Size(580, 120)
+        Me.dgSpeedsFeeds.Size = New System.Drawing.Size(606, 120)
         Me.dgSpeedsFeeds.TabIndex = 8
         '
         'btnSave
@@ -132,7 +132,7 @@ Partial Class frmFeedsSpeeds
         Me.btnSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.btnSave.Location = New System.Drawing.Point(12, 240)
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Size = New System.Drawing.Size(78, 23)
+        Me.btnSave.Size = New System.Drawing.Size(84, 23)
         Me.btnSave.TabIndex = 9
         Me.btnSave.Text = "Save"
         Me.btnSave.UseVisualStyleBackColor = True
@@ -140,9 +140,9 @@ Partial Class frmFeedsSpeeds
         'btnAxial
         '
         Me.btnAxial.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnAxial.Location = New System.Drawing.Point(95, 240)
+        Me.btnAxial.Location = New System.Drawing.Point(100, 240)
         Me.btnAxial.Name = "btnAxial"
-        Me.btnAxial.Size = New System.Drawing.Size(78, 23)
+        Me.btnAxial.Size = New System.Drawing.Size(84, 23)
         Me.btnAxial.TabIndex = 10
         Me.btnAxial.Text = "Axial Depth"
         Me.btnAxial.UseVisualStyleBackColor = True
@@ -150,9 +150,9 @@ Partial Class frmFeedsSpeeds
         'btnGlobalChange
         '
         Me.btnGlobalChange.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnGlobalChange.Location = New System.Drawing.Point(178, 240)
+        Me.btnGlobalChange.Location = New System.Drawing.Point(188, 240)
         Me.btnGlobalChange.Name = "btnGlobalChange"
-        Me.btnGlobalChange.Size = New System.Drawing.Size(78, 23)
+        Me.btnGlobalChange.Size = New System.Drawing.Size(84, 23)
         Me.btnGlobalChange.TabIndex = 11
         Me.btnGlobalChange.Text = "Global Change"
         Me.btnGlobalChange.UseVisualStyleBackColor = True
@@ -160,9 +160,9 @@ Partial Class frmFeedsSpeeds
         'btnNewDuty
         '
         Me.btnNewDuty.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnNewDuty.Location = New System.Drawing.Point(261, 240)
+        Me.btnNewDuty.Location = New System.Drawing.Point(276, 240)
         Me.btnNewDuty.Name = "btnNewDuty"
-        Me.btnNewDuty.Size = New System.Drawing.Size(78, 23)
+        Me.btnNewDuty.Size = New System.Drawing.Size(84, 23)
         Me.btnNewDuty.TabIndex = 12
         Me.btnNewDuty.Text = "New Duty"
         Me.btnNewDuty.UseVisualStyleBackColor = True
@@ -170,9 +170,9 @@ Partial Class frmFeedsSpeeds
         'btnAddTool
         '
         Me.btnAddTool.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnAddTool.Location = New System.Drawing.Point(344, 240)
+        Me.btnAddTool.Location = New System.Drawing.Point(364, 240)
         Me.btnAddTool.Name = "btnAddTool"
-        Me.btnAddTool.Size = New System.Drawing.Size(78, 23)
+        Me.btnAddTool.Size = New System.Drawing.Size(84, 23)
         Me.btnAddTool.TabIndex = 13
         Me.btnAddTool.Text = "Add Tool"
         Me.btnAddTool.UseVisualStyleBackColor = True
@@ -180,9 +180,9 @@ Partial Class frmFeedsSpeeds
         'btnDeleteTool
         '
         Me.btnDeleteTool.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.btnDeleteTool.Location = New System.Drawing.Point(427, 240)
+        Me.btnDeleteTool.Location = New System.Drawing.Point(452, 240)
         Me.btnDeleteTool.Name = "btnDeleteTool"
-        Me.btnDeleteTool.Size = New System.Drawing.Size(78, 23)
+        Me.btnDeleteTool.Size = New System.Drawing.Size(84, 23)
         Me.btnDeleteTool.TabIndex = 14
         Me.btnDeleteTool.Text = "Delete Tool"
         Me.btnDeleteTool.UseVisualStyleBackColor = True
@@ -191,9 +191,9 @@ Partial Class frmFeedsSpeeds
         '
         Me.btnClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnClose.Location = New System.Drawing.Point(510, 240)
+        Me.btnClose.Location = New System.Drawing.Point(540, 240)
         Me.btnClose.Name = "btnClose"
-        Me.btnClose.Size = New System.Drawing.Size(78, 23)
+        Me.btnClose.Size = New System.Drawing.Size(84, 23)
         Me.btnClose.TabIndex = 15
         Me.btnClose.Text = "Close"
         Me.btnClose.UseVisualStyleBackColor = True
@@ -203,7 +203,7 @@ Partial Class frmFeedsSpeeds
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnClose
-        Me.ClientSize = New System.Drawing.Size(604, 275)
+        Me.ClientSize = New System.Drawing.Size(630, 275)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.btnDeleteTool)
         Me.Controls.Add(Me.btnAddTool)
@@ -222,7 +222,7 @@ Partial Class frmFeedsSpeeds
         Me.Controls.Add(Me.cboMaterial)
         Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MinimumSize = New System.Drawing.Size(620, 314)
+        Me.MinimumSize = New System.Drawing.Size(646, 314)
         Me.Name = "frmFeedsSpeeds"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Feeds and Speeds"
