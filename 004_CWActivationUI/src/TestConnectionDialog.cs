@@ -17,7 +17,7 @@ namespace CWActivationUI
     public partial class TestConnectionDialog : ParentForm
     {
         private const int LicenseServerRow = 2;
-        internal List<Troubleshoot> errorModel;
+        private List<Troubleshoot> errorModel;
 
         public TestConnectionDialog(State state, bool isServer, string productName, int x, int y, ErrorObject error) : base(state, isServer, productName, x, y)
         {
