@@ -13,8 +13,10 @@ namespace CWActivationUI.Helper
     public class DataGridViewImageAnimator
     {
         private readonly DataGridView _grid;
-        // The cells (column, row) that painted each animating image since its last frame.
+        // The cells (column, row) that painted each animating image since its last frame, and the
+        // handler ImageAnimator calls for it (it may call it without naming the image).
         private readonly Dictionary<Image, HashSet<Point>> _cells = new Dictionary<Image, HashSet<Point>>();
+        private readonly Dictionary<Image, EventHandler> _handlers = new Dictionary<Image, EventHandler>();
 
         public DataGridViewImageAnimator(DataGridView grid)
         {
@@ -33,7 +35,8 @@ namespace CWActivationUI.Helper
                 if (!_cells.ContainsKey(image))
                 {
                     _cells[image] = new HashSet<Point>();
-                    ImageAnimator.Animate(image, OnFrameChanged);
+                    _handlers[image] = (s, args) => OnFrameChanged(image);
+                    ImageAnimator.Animate(image, _handlers[image]);
                 }
                 _cells[image].Add(new Point(e.ColumnIndex, e.RowIndex));
             }
@@ -45,9 +48,8 @@ namespace CWActivationUI.Helper
         /// Called by ImageAnimator on its own thread; the repaint is passed to the grid's thread.
         /// An image no cell painted since the last frame is no longer shown and stops animating.
         /// </summary>
-        private void OnFrameChanged(object sender, EventArgs e)
+        private void OnFrameChanged(Image image)
         {
-            Image image = (Image)sender;
             List<Point> cells;
             lock (_cells)
             {
@@ -57,7 +59,8 @@ namespace CWActivationUI.Helper
                 if (painted.Count == 0)
                 {
                     _cells.Remove(image);
-                    ImageAnimator.StopAnimate(image, OnFrameChanged);
+                    ImageAnimator.StopAnimate(image, _handlers[image]);
+                    _handlers.Remove(image);
                     return;
                 }
                 cells = new List<Point>(painted);
@@ -79,9 +82,10 @@ namespace CWActivationUI.Helper
         {
             lock (_cells)
             {
-                foreach (Image image in _cells.Keys)
-                    ImageAnimator.StopAnimate(image, OnFrameChanged);
+                foreach (KeyValuePair<Image, EventHandler> animation in _handlers)
+                    ImageAnimator.StopAnimate(animation.Key, animation.Value);
                 _cells.Clear();
+                _handlers.Clear();
             }
         }
     }
