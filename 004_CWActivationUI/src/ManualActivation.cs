@@ -139,8 +139,8 @@ namespace CWActivationUI
         private void btnCancel_Click(object sender, EventArgs e)
         {
             // The owner form is shown again before this dialog is disposed, so the user returns to
-            // the previous window.
-            Owner.Show();
+            // the previous window; started alone, it has none.
+            Owner?.Show();
             Dispose();
         }
 
