@@ -187,7 +187,10 @@ Public Class frmLibraryMaterial
         Array.Copy(commandLineArgs, 1, parameters, 0, commandLineArgs.Length - 1)
         ' Any argument containing a slash or backslash is offered to both setters. Each setter
         ' ignores values it does not recognise, so one switch can carry either units or an
-        ' application setting.
+        ' application setting. Both stored values are kept first, so the Close button puts back
+        ' whichever a switch changed.
+        wasMetricMode = api.MetricMode
+        wasApplicationSetting = api.ApplicationSetting
         For Each measure As String In parameters.Where(Function(arg) arg.IndexOf("/") >= 0 Or arg.IndexOf("\") >= 0)
             SetArgUnits(measure)
             SetArgAppDomain(measure)
@@ -220,11 +223,10 @@ Public Class frmLibraryMaterial
                 Case "metric"
                     measure = "metric"
             End Select
-            ' Only a recognised unit sets singleSession and records the prior mode, so the Close
-            ' button can put the stored setting back.
+            ' Only a recognised unit sets singleSession, so the Close button can put the stored
+            ' setting back.
             If measure.Equals("imperial") Or measure.Equals("metric") Then
                 singleSession = True
-                wasMetricMode = Boolean.Parse(api.MetricMode.ToString)
                 api.MetricMode = measure.Equals("metric")
             End If
         End If
@@ -242,11 +244,9 @@ Public Class frmLibraryMaterial
                 Case "mes"
                     value = "VelveVel"
             End Select
-            ' Only the two mapped values change ApplicationSetting. The previous value is kept for
-            ' restoring on Close.
+            ' Only the two mapped values change ApplicationSetting, to be restored on Close.
             If value.Equals("CAMWorks") Or value.Equals("VelveVel") Then
                 singleSession = True
-                wasApplicationSetting = api.ApplicationSetting
                 api.ApplicationSetting = value
             End If
         End If
