@@ -14,11 +14,9 @@ namespace CWWebAPI.Model
         public HashSet<string> ActivationIds = new HashSet<string>();
         public bool isActIdActivatable = true;
         public BackgroundLicenseUpdates.ActivateState ActIDstate = BackgroundLicenseUpdates.ActivateState.Activatable;
-        public State state;
 
         public Product(State state)
         {
-            this.state = state;
             dt.Columns.Add("Product");
             dt.Columns.Add("Version");
             dt.Columns.Add("Expiry");
