@@ -138,20 +138,20 @@ Public Class frmFeedsSpeeds
 
     Private Sub btnAxial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAxial.Click
         Dim axial As New frmFeedsSpeedsAxial(MaterialID, ToolNameID, MachineDutyID, OpID)
-        axial.ShowDialog()
+        axial.ShowDialog(Me)
         fillPage()
     End Sub
 
     Private Sub btnGlobalChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGlobalChange.Click
         Dim globalChange As New frmFeedsSpeedsGlobalChange(MaterialID, ToolNameID, MachineDutyID, OpID)
-        globalChange.ShowDialog()
+        globalChange.ShowDialog(Me)
         fillPage()
     End Sub
 
     Private Sub btnNewDuty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewDuty.Click
         ' The new duty copies the values of the duty selected now.
         Dim machineDuty As New frmFeedsSpeedsMachineDuty(cboDuty.Text, MachineDutyID)
-        machineDuty.ShowDialog()
+        machineDuty.ShowDialog(Me)
         loadFlag = True
         SpeedsFeeds.fillDutyClass(cboDuty, MachineDutyID)
         loadFlag = False
@@ -172,7 +172,7 @@ Public Class frmFeedsSpeeds
 
     Private Sub OpenToolDialog(ByVal addTool As Boolean)
         Dim tool As New frmFeedsSpeedsTool(cboTool.Text, ToolNameID, MaterialID, OpID, MachineDutyID, addTool)
-        tool.ShowDialog()
+        tool.ShowDialog(Me)
         loadFlag = True
         SpeedsFeeds.fillToolList(cboTool, OpID, ToolNameID, MaterialID, MachineDutyID)
         loadFlag = False

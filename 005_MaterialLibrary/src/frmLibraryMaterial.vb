@@ -376,7 +376,7 @@ Public Class frmLibraryMaterial
                 ' MouseClick enables this item only for level-2 nodes. The node is removed
                 ' directly instead of reloading the tree with fillPage.
                 MaterialLibraryCOM.MaterialService.DeleteMaterial(CType(Me.tvMaterial.SelectedNode.Tag, Long))
-                Me.tvMaterial.Nodes.Remove(Me.tvMaterial.SelectedNode)
+                Me.tvMaterial.SelectedNode.Remove()
             End If
         End If
     End Sub
