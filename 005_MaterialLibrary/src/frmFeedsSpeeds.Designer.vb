@@ -120,6 +120,7 @@ Partial Class frmFeedsSpeeds
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.dgSpeedsFeeds.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgSpeedsFeeds.DefaultCellStyle.Format = "G10"
         Me.dgSpeedsFeeds.Location = New System.Drawing.Point(12, 108)
         Me.dgSpeedsFeeds.MultiSelect = False
         Me.dgSpeedsFeeds.Name = "dgSpeedsFeeds"
