@@ -37,9 +37,11 @@ Public Class APIUtils
         End Get
     End Property
 
+    ''' <summary>Mono can save a setting it only read as blank: a blank one is the default.</summary>
     Public Property Language As String
         Get
-            Return userSettings.GetLanguage()
+            Dim value As String = userSettings.GetLanguage()
+            Return If(String.IsNullOrEmpty(value), "English", value)
         End Get
         Set(value As String)
             userSettings.SetLanguage(value)
@@ -57,7 +59,8 @@ Public Class APIUtils
 
     Public Property ApplicationSetting As String
         Get
-            Return My.Settings.ApplicationSetting
+            Dim value As String = My.Settings.ApplicationSetting
+            Return If(String.IsNullOrEmpty(value), "Default", value)
         End Get
         Set(value As String)
             My.Settings.ApplicationSetting = value

@@ -10,6 +10,9 @@ Friend Module DBUtils
         builder.DataSource = api.DatabaseFile()
         builder.FailIfMissing = True
         Dim connection As New SQLiteConnection(builder.ToString())
+        ' Integer columns (the ids) are read as Int32, the Integer the callers pass and compare.
+        connection.Flags = connection.Flags Or SQLiteConnectionFlags.UseConnectionTypes
+        connection.AddTypeMapping("INTEGER", DbType.Int32, False)
         Try
             connection.Open()
         Catch

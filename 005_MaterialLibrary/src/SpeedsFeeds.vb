@@ -19,9 +19,8 @@ Public Class SpeedsFeeds
         cboName.DataSource = ds.Tables("matList")
         cboName.ValueMember = "MaterialID"
         cboName.DisplayMember = "CommonName"
-        ' An ID of zero or less keeps the default selection. The ID columns hold Long values, so the
-        ' ID is matched as a Long.
-        If selectedMaterial > 0 Then cboName.SelectedValue = CLng(selectedMaterial)
+        ' An ID of zero or less keeps the default selection.
+        If selectedMaterial > 0 Then cboName.SelectedValue = selectedMaterial
         ' If no ID was given, or the ID is not in the list, the first row is selected; an empty
         ' table leaves nothing selected. The row count is read from the first table, not the one
         ' named "matList".
@@ -45,7 +44,7 @@ Public Class SpeedsFeeds
         cboName.DataSource = ds.Tables(0)
         cboName.ValueMember = "MaterialDutyID"
         cboName.DisplayMember = "DutyName"
-        If selectedItem > 0 Then cboName.SelectedValue = CLng(selectedItem)
+        If selectedItem > 0 Then cboName.SelectedValue = selectedItem
         If cboName.SelectedValue Is Nothing And ds.Tables(0).Rows.Count > 0 Then cboName.SelectedIndex = 0
     End Sub
 
@@ -64,7 +63,7 @@ Public Class SpeedsFeeds
         cboName.DataSource = ds.Tables("temp")
         cboName.ValueMember = "OpID"
         cboName.DisplayMember = "OpName"
-        If selectedItem > 0 Then cboName.SelectedValue = CLng(selectedItem)
+        If selectedItem > 0 Then cboName.SelectedValue = selectedItem
         If cboName.SelectedValue Is Nothing And ds.Tables(0).Rows.Count > 0 Then cboName.SelectedIndex = 0
     End Sub
 
@@ -83,7 +82,7 @@ Public Class SpeedsFeeds
         cboName.DataSource = ds.Tables(0)
         cboName.ValueMember = "ToolNameID"
         cboName.DisplayMember = "ToolName"
-        If selectedItem > 0 Then cboName.SelectedValue = CLng(selectedItem)
+        If selectedItem > 0 Then cboName.SelectedValue = selectedItem
         ' Falls back to the first tool when the requested ID is absent or none was given; an empty
         ' list leaves nothing selected.
         If cboName.SelectedValue Is Nothing And ds.Tables(0).Rows.Count > 0 Then cboName.SelectedIndex = 0

@@ -79,7 +79,7 @@ Public Class frmLibraryMaterialAdd
             txtMaterialName10.Text = material.MaterialName10
             txtDescription.Text = material.Description
         End If
-        If classID > 0 Then cboClass.SelectedValue = CLng(classID)
+        If classID > 0 Then cboClass.SelectedValue = classID
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

@@ -17,10 +17,10 @@ Public Class FeedsSpeedsTests
                        library.tvMaterial.SelectedNode = Node(library.tvMaterial, "Carbon and Alloy Steel", "4140 Steel")
                        Using dialogs As New Dialogs(DialogStep.OnForm(Of frmFeedsSpeeds)(
                            Sub(fs)
-                               Assert.Equal(2L, fs.cboMaterial.SelectedValue)
-                               fs.cboDuty.SelectedValue = 3L
-                               fs.cboOperation.SelectedValue = 9L
-                               fs.cboTool.SelectedValue = 8L
+                               Assert.Equal(2, fs.cboMaterial.SelectedValue)
+                               fs.cboDuty.SelectedValue = 3
+                               fs.cboOperation.SelectedValue = 9
+                               fs.cboTool.SelectedValue = 8
                                Assert.Equal({"Speed (SFM)", "Feed (IPT)", "Radial Width (%)", "Axial Depth (xD)"},
                                             fs.dgSpeedsFeeds.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.HeaderText))
                                Assert.Equal(255.0, CDbl(fs.dgSpeedsFeeds.Rows(0).Cells("Value1").Value))

@@ -172,7 +172,7 @@ Public Class ProgramTests
                    Using db As New TestDatabase()
                        Using form As New frmLibraryMaterial(), dialogs As New Dialogs(DialogStep.OnForm(Of frmFeedsSpeeds)(
                            Sub(fs)
-                               Assert.Equal({2L, 3L, 9L, 8L}, {fs.cboMaterial.SelectedValue, fs.cboDuty.SelectedValue, fs.cboOperation.SelectedValue, fs.cboTool.SelectedValue})
+                               Assert.Equal(New Object() {2, 3, 9, 8}, {fs.cboMaterial.SelectedValue, fs.cboDuty.SelectedValue, fs.cboOperation.SelectedValue, fs.cboTool.SelectedValue})
                                fs.btnClose.PerformClick()
                            End Sub))
                            form.Show()

@@ -63,9 +63,9 @@ Public Class LibraryTests
         Assert.Equal(1, tree.Nodes.Count)
         Dim classes = tree.Nodes(0).Nodes.Cast(Of TreeNode)().ToList()
         Assert.Equal({"Aluminium", "Carbon and Alloy Steel", "Stainless Steel"}, classes.Select(Function(n) n.Text))
-        Assert.Equal(3L, classes(0).Tag)
+        Assert.Equal(3, classes(0).Tag)
         Assert.Equal({"6061-T6 Aluminum", "7075-T6 Aluminum"}, classes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
-        Assert.Equal(4L, classes(0).Nodes(0).Tag)
+        Assert.Equal(4, classes(0).Nodes(0).Tag)
     End Sub
 
     <Fact>
