@@ -38,6 +38,26 @@ namespace SearchAndDeleteReg.Tests
                 return key != null;
         }
 
+        // The shallowest key of the path that is not there yet: deleting it removes all that the test makes.
+        static string FirstMissing(string path)
+        {
+            string sofar = "";
+            foreach (string part in path.TrimEnd('\\').Split('\\'))
+            {
+                sofar += part;
+                if (!Exists(sofar))
+                    return sofar;
+                sofar += "\\";
+            }
+            return null;
+        }
+
+        static void DeleteMade(string made)
+        {
+            if (made != null)
+                Registry.CurrentUser.DeleteSubKeyTree(made, false);
+        }
+
         static string FirstHost(string version)
         {
             var hosts = new List<string>();
@@ -53,6 +73,7 @@ namespace SearchAndDeleteReg.Tests
             string product = version.Substring(0, version.LastIndexOf(' '));
             string part = HostRoot(host, false) + "CommandManager\\PartContext\\";
             string api = HostRoot(host, true) + "Custom API Toolbars\\";
+            string madePart = FirstMissing(part), madeApi = FirstMissing(api);
             try
             {
                 MakeKey(part + "Tab1", "RefName", version + " Tools");
@@ -69,8 +90,8 @@ namespace SearchAndDeleteReg.Tests
             }
             finally
             {
-                Registry.CurrentUser.DeleteSubKeyTree(HostRoot(host, false), false);
-                Registry.CurrentUser.DeleteSubKeyTree(HostRoot(host, true), false);
+                DeleteMade(madePart);
+                DeleteMade(madeApi);
             }
         }
 
@@ -80,6 +101,7 @@ namespace SearchAndDeleteReg.Tests
             string version = PreselectedVersion();
             string host = FirstHost(version);
             string assy = HostRoot(host, false) + "CommandManager\\AssyContext\\";
+            string made = FirstMissing(assy);
             try
             {
                 MakeKey(assy + "Tab1", "RefName", version);
@@ -97,7 +119,7 @@ namespace SearchAndDeleteReg.Tests
             }
             finally
             {
-                Registry.CurrentUser.DeleteSubKeyTree(HostRoot(host, false), false);
+                DeleteMade(made);
             }
         }
     }
