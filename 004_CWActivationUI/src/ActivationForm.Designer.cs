@@ -91,7 +91,7 @@ namespace CWActivationUI
             this.add.Font = new System.Drawing.Font("Segoe UI", 9F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.add.Location = new System.Drawing.Point(453, 179);
             this.add.Name = "add";
-            this.add.Size = new System.Drawing.Size(55, 21);
+            this.add.Size = new System.Drawing.Size(55, 23);
             this.add.TabIndex = 3;
             this.add.Text = "Add";
             this.add.UseVisualStyleBackColor = true;

@@ -68,7 +68,7 @@ namespace CWActivationUI
             // 
             this.DeactMainlbl.AutoSize = true;
             this.DeactMainlbl.Font = new System.Drawing.Font("Segoe UI", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
-            this.DeactMainlbl.ForeColor = System.Drawing.SystemColors.ActiveCaptionText;
+            this.DeactMainlbl.ForeColor = System.Drawing.SystemColors.ControlText;
             this.DeactMainlbl.Location = new System.Drawing.Point(9, 9);
             this.DeactMainlbl.Name = "DeactMainlbl";
             this.DeactMainlbl.Size = new System.Drawing.Size(215, 17);
@@ -256,7 +256,7 @@ namespace CWActivationUI
             this.Controls.Add(this.DeactMainlbl);
             this.Controls.Add(this.splitter1);
             this.Font = new System.Drawing.Font("Segoe UI", 8F);
-            this.ForeColor = System.Drawing.SystemColors.ActiveCaptionText;
+            this.ForeColor = System.Drawing.SystemColors.ControlText;
             this.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle;
             this.Icon = ((System.Drawing.Icon)(resources.GetObject("$this.Icon")));
             this.MaximizeBox = false;

@@ -199,13 +199,14 @@ namespace CWActivationUI
 
         /// <summary>
         /// The wait cursor covers the whole response processing, including the modal licence
-        /// dialog.
+        /// dialog. Then a modal dialog closes with Cancel; one started alone stays open.
         /// </summary>
         private void btnActivate_Click(object sender, EventArgs e)
         {
             Cursor = Cursors.WaitCursor;
             ProcessResponse();
             Cursor = Cursors.Default;
+            DialogResult = DialogResult.Cancel;
         }
 
 
@@ -536,7 +537,6 @@ namespace CWActivationUI
             // 
             // btnActivate
             // 
-            this.btnActivate.DialogResult = System.Windows.Forms.DialogResult.Cancel;
             resources.ApplyResources(this.btnActivate, "btnActivate");
             this.btnActivate.Name = "btnActivate";
             this.btnActivate.UseVisualStyleBackColor = true;

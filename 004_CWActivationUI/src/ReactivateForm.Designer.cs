@@ -196,7 +196,7 @@ namespace CWActivationUI
     " Internet. If you want to reactivate manually you need deactivate the product an" +
     "d then activate it.)";
             this.radioOffline.TextAlign = System.Drawing.ContentAlignment.TopLeft;
-            this.radioOffline.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage;
+            this.radioOffline.TextImageRelation = System.Windows.Forms.TextImageRelation.Overlay;
             this.radioOffline.UseVisualStyleBackColor = true;
             this.radioOffline.CheckedChanged += new System.EventHandler(this.radioOffline_CheckedChanged);
             // 

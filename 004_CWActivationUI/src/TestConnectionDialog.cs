@@ -139,7 +139,7 @@ namespace CWActivationUI
 
         private void btnClose_Click(object sender, EventArgs e)
         {
-            Dispose();
+            Close();
         }
     }
 }

@@ -49,15 +49,21 @@ namespace CWActivationUI.Tests
         }
 
         [Fact]
-        public void ConnectionTest_ShowsTheRefusal_TheLicenceServerRowFailsAndTheOthersFollowTheNetwork()
+        public void ConnectionTest_ShowsTheRefusal_TheLicenceServerRowFailsAndTheOthersFollowTheNetwork_CloseGivesBackTheOwner()
         {
-            IWebApi lib = new OnlineAPI();
-            Product product = new Product(State.InitialState);
-            Assert.Equal(APISTATUS.WEB_UNKNOWN_ERROR, lib.GetAllProduct(false, Id1, ref product));
-
-            using (TestConnectionDialog dialog = new TestConnectionDialog(State.ACTIVATION_STATE, false, "Pro", 0, 0, lib.GetLastError()))
+            using (ActivationForm activation = new ActivationForm(State.ACTIVATION_STATE, false, "Pro", 0, 0))
             {
-                dialog.Show();
+                activation.Show();
+                Ui.Get<ListBox>(activation, "ActivationIdListBox").Items.Add(Id1);
+                var seen = Ui.Answer(() => Ui.Click(activation, "findmyproduct_Click"), d => CheckRefusalAndClose((TestConnectionDialog)d));
+                Assert.Equal(new[] { "TestConnectionDialog" }, seen);
+                Assert.True(activation.Enabled);
+            }
+        }
+
+        private static void CheckRefusalAndClose(TestConnectionDialog dialog)
+        {
+            {
                 Assert.True(Ui.WaitFor(() => ChecksDone(dialog)));
                 Assert.Equal(dialog.GetPropertyValue("TEST_CONNECTION_LBL_ERROR") + "11002", Ui.Get<Label>(dialog, "errorLbl").Text);
                 Assert.Equal(dialog.GetErrorCodeValue("11002"), Ui.Get<Label>(dialog, "errorMsgLbl").Text);
@@ -73,6 +79,7 @@ namespace CWActivationUI.Tests
                 DataGridView grid = Ui.Get<DataGridView>(dialog, "troubleshootGrid");
                 Assert.Equal(dialog.GetPropertyValue("LICENSEERVERCONNECTION"), grid.Rows[2].Cells[1].Value);
                 Assert.Equal(dialog.GetPropertyValue("DIAGNOSIS_LICENSE_SERVER_MSG"), grid.Rows[2].Cells[2].Value);
+                Ui.Get<Button>(dialog, "btnClose").PerformClick();
             }
         }
 

@@ -41,15 +41,31 @@ namespace CWActivationUI.Tests
         }
 
         [Fact]
-        public void AChosenResponseFileIsRefused()
+        public void AChosenResponseFileIsRefused_ThenTheDialogClosesAndTheActivationFormComesBack()
         {
             string response = Path.GetTempFileName();
             File.WriteAllText(response, "<Response />");
-            using (var form = Start(State.ACTIVATION_STATE, "ID-0000-1111-2222-A"))
+            using (var activation = new ActivationForm(State.ACTIVATION_STATE, false, "TestProduct", 100, 50))
             {
-                Ui.Set(form, "resposeFilePath", response);
-                var seen = Ui.Answer(() => Ui.Click(form, "btnActivate_Click"));
-                Assert.Equal(new[] { Resources.ERROR_DIALOG_CAPTION + "|" + Resources.IDS_CW_LIC_RESPONSE_CORRUPT_INVALID }, seen);
+                activation.Show();
+                Ui.Get<TextBox>(activation, "txtEntitlementNo").Text = "ID-0000-1111-2222-A";
+                Ui.Click(activation, "add_Click");
+                Ui.Get<RadioButton>(activation, "radioOffline").Checked = true;
+                Ui.Click(activation, "radioOffline_Click");
+                Ui.Get<CheckBox>(activation, "chkboxAgree").Checked = true;
+                bool closed = false;
+                var seen = Ui.Answer(() => Ui.Click(activation, "btnActivate_Click"), d =>
+                {
+                    // As btnOpen_Click leaves it once a file is chosen.
+                    Ui.Set(d, "resposeFilePath", response);
+                    Button apply = Ui.Get<Button>(d, "btnActivate");
+                    apply.Enabled = true;
+                    apply.PerformClick();
+                    closed = !d.Visible;
+                });
+                Assert.Equal(new[] { "ManualActivation", Resources.ERROR_DIALOG_CAPTION + "|" + Resources.IDS_CW_LIC_RESPONSE_CORRUPT_INVALID }, seen);
+                Assert.True(closed);
+                Assert.True(activation.Visible && activation.Enabled);
             }
             File.Delete(response);
         }

@@ -39,28 +39,34 @@ namespace CWActivationUI.Tests
         /// <summary>
         /// Runs the action; each message box met is recorded as "caption|text" and its first
         /// button (OK) pressed, each other modal form is recorded by type name, handed to
-        /// onDialog, and closed.
+        /// onDialog, and closed unless onDialog closed it.
         /// </summary>
         public static List<string> Answer(Action action, Action<Form> onDialog = null)
         {
             var seen = new List<string>();
+            var handed = new HashSet<Form>();
             var timer = new Timer { Interval = 200 };
             timer.Tick += (s, e) =>
             {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Modal).ToList())
-                {
-                    if (f.GetType().Name == "MessageBoxForm")
-                    {
-                        seen.Add(f.Text + "|" + Get<string>(f, "msgbox_text"));
-                        Get<Button[]>(f, "buttons")[0].PerformClick();
-                    }
-                    else
-                    {
-                        seen.Add(f.GetType().Name);
-                        onDialog?.Invoke(f);
-                        f.Close();
-                    }
+                Form f = Application.OpenForms.Cast<Form>().LastOrDefault(o => o.Visible && o.Modal && !handed.Contains(o));
+                if (f == null)
                     return;
+                if (f.GetType().Name == "MessageBoxForm")
+                {
+                    seen.Add(f.Text + "|" + Get<string>(f, "msgbox_text"));
+                    Get<Button[]>(f, "buttons")[0].PerformClick();
+                }
+                else
+                {
+                    seen.Add(f.GetType().Name);
+                    handed.Add(f);
+                    // Handled outside this tick, so that the timer answers the boxes it opens.
+                    f.BeginInvoke((Action)(() =>
+                    {
+                        onDialog?.Invoke(f);
+                        if (f.Visible)
+                            f.Close();
+                    }));
                 }
             };
             timer.Start();

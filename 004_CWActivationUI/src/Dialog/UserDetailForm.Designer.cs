@@ -55,7 +55,7 @@ namespace CWActivationUI.Dialog
             // 
             this.MainLbl.AutoSize = true;
             this.MainLbl.Font = new System.Drawing.Font("Segoe UI", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
-            this.MainLbl.ForeColor = System.Drawing.SystemColors.ActiveCaptionText;
+            this.MainLbl.ForeColor = System.Drawing.SystemColors.ControlText;
             this.MainLbl.Location = new System.Drawing.Point(9, 11);
             this.MainLbl.Name = "MainLbl";
             this.MainLbl.Size = new System.Drawing.Size(120, 17);
@@ -129,7 +129,7 @@ namespace CWActivationUI.Dialog
             this.Controls.Add(this.MainLbl);
             this.Controls.Add(this.splitter1);
             this.Font = new System.Drawing.Font("Segoe UI", 8F);
-            this.ForeColor = System.Drawing.SystemColors.ActiveCaptionText;
+            this.ForeColor = System.Drawing.SystemColors.ControlText;
             this.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle;
             this.Icon = ((System.Drawing.Icon)(resources.GetObject("$this.Icon")));
             this.MaximizeBox = false;

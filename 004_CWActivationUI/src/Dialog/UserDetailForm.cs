@@ -75,7 +75,7 @@ namespace CWActivationUI.Dialog
 
         private void btnCancel_Click(object sender, EventArgs e)
         {
-            Dispose();
+            Close();
         }
     }
 }
