@@ -67,8 +67,10 @@ Public Class frmFeedsSpeeds
         SpeedsFeeds.fillMaterialList(cboMaterial, MaterialID)
         SpeedsFeeds.fillDutyClass(cboDuty, MachineDutyID)
         SpeedsFeeds.fillOpClass(cboOperation, OpID)
+        ' The tool list is still empty here, so the requested tool is kept aside.
+        Dim requestedTool As Integer = ToolNameID
         ReadSelection()
-        SpeedsFeeds.fillToolList(cboTool, OpID, ToolNameID, MaterialID, MachineDutyID)
+        SpeedsFeeds.fillToolList(cboTool, OpID, requestedTool, MaterialID, MachineDutyID)
         loadFlag = False
         fillPage()
     End Sub

@@ -157,6 +157,7 @@ Partial Class frmFeedsSpeedsAxial
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnClose
+        Me.Text = "End Mill Percentage Buried Table"
         Me.ClientSize = New System.Drawing.Size(352, 501)
         Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
@@ -175,7 +176,6 @@ Partial Class frmFeedsSpeedsAxial
         Me.Name = "frmFeedsSpeedsAxial"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "End Mill Percentage Buried Table"
         CType(Me.dgAxial, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -91,6 +91,7 @@ Partial Class frmFeedsSpeedsAxialEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnCancel
+        Me.Text = "End Mill Percentage Buried Table Add / Edit"
         Me.ClientSize = New System.Drawing.Size(257, 117)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
@@ -104,7 +105,6 @@ Partial Class frmFeedsSpeedsAxialEdit
         Me.Name = "frmFeedsSpeedsAxialEdit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "End Mill Percentage Buried Table Add / Edit"
         CType(Me.nudAxialPercentBuried, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudFeedRatePercent, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

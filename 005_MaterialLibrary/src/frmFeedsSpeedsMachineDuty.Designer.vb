@@ -72,6 +72,7 @@ Partial Class frmFeedsSpeedsMachineDuty
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnCancel
+        Me.Text = "Add Class"
         Me.ClientSize = New System.Drawing.Size(278, 105)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnCreate)
@@ -83,7 +84,6 @@ Partial Class frmFeedsSpeedsMachineDuty
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "frmFeedsSpeedsClass"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Add Class"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -97,6 +97,7 @@ Partial Class frmFeedsSpeedsTool
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnCancel
+        Me.Text = "Add Tool"
         Me.ClientSize = New System.Drawing.Size(278, 151)
         Me.ControlBox = False
         Me.Controls.Add(Me.chkGlobalDuty)
@@ -110,7 +111,6 @@ Partial Class frmFeedsSpeedsTool
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "frmFeedsSpeedsTool"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Add Tool"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

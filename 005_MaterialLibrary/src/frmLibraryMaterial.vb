@@ -37,9 +37,11 @@ Public Class frmLibraryMaterial
     Private Sub frmLibraryMaterial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        InitializeApp()
-
+        ' The stored place and size come first, so a database failure that closes the form saves
+        ' them back unchanged.
         RestoreSizeSettings()
+
+        InitializeApp()
 
         Dim commandLineArgs As String() = Environment.GetCommandLineArgs()
         If commandLineArgs.Length > 1 Then
@@ -242,10 +244,10 @@ Public Class frmLibraryMaterial
                 Case "camworks"
                     value = "CAMWorks"
                 Case "mes"
-                    value = "VelveVel"
+                    value = "Micro Estimating"
             End Select
             ' Only the two mapped values change ApplicationSetting, to be restored on Close.
-            If value.Equals("CAMWorks") Or value.Equals("VelveVel") Then
+            If value.Equals("CAMWorks") Or value.Equals("Micro Estimating") Then
                 singleSession = True
                 api.ApplicationSetting = value
             End If
@@ -287,6 +289,7 @@ Public Class frmLibraryMaterial
         ' Editing passes the material's Tag as the first argument where adding passes 0.
         myFrmLibMatAdd = New frmLibraryMaterialAdd(0, iShop, 0)
         myFrmLibMatAdd.ShowDialog()
+        myFrmLibMatAdd.Dispose()
         fillPage()
     End Sub
 
@@ -350,6 +353,7 @@ Public Class frmLibraryMaterial
                 End If
                 myFrmLibMatAdd = New frmLibraryMaterialAdd(0, iShop, 0)
                 myFrmLibMatAdd.ShowDialog()
+                myFrmLibMatAdd.Dispose()
                 fillPage()
             End If
         End If
@@ -363,6 +367,7 @@ Public Class frmLibraryMaterial
             Dim myFrmLibMatAdd As frmLibraryMaterialAdd
             myFrmLibMatAdd = New frmLibraryMaterialAdd(CType(Me.tvMaterial.SelectedNode.Tag, Integer), 0, 0)
             myFrmLibMatAdd.ShowDialog()
+            myFrmLibMatAdd.Dispose()
             fillPage()
             myNode.EnsureVisible()
         End If
@@ -403,6 +408,7 @@ Public Class frmLibraryMaterial
                 Dim myFrmLibMatAdd As frmLibraryMaterialAdd
                 myFrmLibMatAdd = New frmLibraryMaterialAdd(CType(Me.tvMaterial.SelectedNode.Tag, Integer), 0, 0)
                 myFrmLibMatAdd.ShowDialog()
+                myFrmLibMatAdd.Dispose()
                 fillPage()
                 myNode.EnsureVisible()
             End If

@@ -126,6 +126,8 @@ Friend Class Dialogs
                                                nextStep.Act(target)
                                            Catch ex As Exception
                                                errors.Add(ex)
+                                               ' A failed step closes its window, so the program goes on and the test ends.
+                                               If target.Visible Then target.DialogResult = DialogResult.Cancel
                                            End Try
                                        End Sub))
         ElseIf Not actedOn.Contains(top) Then

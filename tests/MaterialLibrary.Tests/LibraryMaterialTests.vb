@@ -113,6 +113,24 @@ Public Class LibraryMaterialTests
     End Sub
 
     <Fact>
+    Public Sub NewAndDeleteAfterTheTreeIsFilledAgainStartFromTheRoot()
+        UI.Run(Sub()
+                   Using db As New TestDatabase(), form As New frmLibraryMaterial()
+                       form.Show()
+                       Using dialogs As New Dialogs(DialogStep.OnForm(Of frmLibraryMaterialAdd)(Sub(add) add.btnCancel.PerformClick()),
+                                                    DialogStep.OnForm(Of frmLibraryMaterialAdd)(Sub(add) add.btnCancel.PerformClick()),
+                                                    DialogStep.Answer(DialogResult.OK))
+                           form.tsbNew.PerformClick()
+                           form.tsbNew.PerformClick()
+                           form.tsbDelete.PerformClick()
+                           dialogs.WaitDone()
+                           Assert.Equal({"Please select a material first."}, dialogs.Messages)
+                       End Using
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteFromToolbarAndContextMenuAfterConfirmation()
         UI.Run(Sub()
                    Using db As New TestDatabase(), form As New frmLibraryMaterial()

@@ -172,11 +172,11 @@ Public Class ProgramTests
                    Using db As New TestDatabase()
                        Using form As New frmLibraryMaterial(), dialogs As New Dialogs(DialogStep.OnForm(Of frmFeedsSpeeds)(
                            Sub(fs)
-                               Assert.Equal(New Object() {2, 3, 9, 8}, {fs.cboMaterial.SelectedValue, fs.cboDuty.SelectedValue, fs.cboOperation.SelectedValue, fs.cboTool.SelectedValue})
+                               Assert.Equal(New Object() {2, 3, 9, 7}, {fs.cboMaterial.SelectedValue, fs.cboDuty.SelectedValue, fs.cboOperation.SelectedValue, fs.cboTool.SelectedValue})
                                fs.btnClose.PerformClick()
                            End Sub))
                            form.Show()
-                           StartWith(form, "MaterialLibrary.exe", "/metric", "/mes", "2|8|3|9")
+                           StartWith(form, "MaterialLibrary.exe", "/metric", "/mes", "2|7|3|9")
                            dialogs.WaitDone()
                            Assert.True(db.Api.MetricMode)
                            Assert.NotEqual("Default", db.Api.ApplicationSetting)
@@ -190,6 +190,21 @@ Public Class ProgramTests
                            form.Show()
                            Assert.Equal(New Drawing.Point(40, 50), form.Location)
                        End Using
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheApplicationSwitchSetsAnApplicationThePreferencesSave()
+        UI.Run(Sub()
+                   Using db As New TestDatabase(), form As New frmLibraryMaterial(),
+                         dialogs As New Dialogs(DialogStep.OnForm(Of frmUserPreferences)(Sub(prefs) prefs.btnSave.PerformClick()))
+                       form.Show()
+                       StartWith(form, "MaterialLibrary.exe", "/mes")
+                       form.tsbSettings.PerformClick()
+                       dialogs.WaitDone()
+                       Assert.Equal("Micro Estimating", db.Api.ApplicationSetting)
+                       Assert.True(form.Visible)
                    End Using
                End Sub)
     End Sub

@@ -6,7 +6,8 @@ Namespace Utils
 
         ''' <summary>
         ''' Refills the tree: a root (Tag 0), the material classes (Tag = class id, names through the
-        ''' translator) and under each its active materials (Tag = material id).
+        ''' translator) and under each its active materials (Tag = material id). The root is left
+        ''' selected, as at the start.
         ''' </summary>
         Public Shared Sub fillMaterialStockTree(tree As TreeView, translator As IDefaultTranslator)
             Dim classes As DataSet = DBUtils.Fill("classes", "SELECT MaterialClassID, ClassName FROM MaterialClass ORDER BY ClassName")
@@ -26,6 +27,7 @@ Namespace Utils
             Next
             root.Expand()
             tree.EndUpdate()
+            tree.SelectedNode = root
         End Sub
 
         ''' <summary>Adds a text column bound to the property; width 0 keeps the default width.</summary>
