@@ -63,24 +63,22 @@ namespace CWActivationUI.Tests
 
         private static void CheckRefusalAndClose(TestConnectionDialog dialog)
         {
-            {
-                Assert.True(Ui.WaitFor(() => ChecksDone(dialog)));
-                Assert.Equal(dialog.GetPropertyValue("TEST_CONNECTION_LBL_ERROR") + "11002", Ui.Get<Label>(dialog, "errorLbl").Text);
-                Assert.Equal(dialog.GetErrorCodeValue("11002"), Ui.Get<Label>(dialog, "errorMsgLbl").Text);
+            Assert.True(Ui.WaitFor(() => ChecksDone(dialog)));
+            Assert.Equal(dialog.GetPropertyValue("TEST_CONNECTION_LBL_ERROR") + "11002", Ui.Get<Label>(dialog, "errorLbl").Text);
+            Assert.Equal(dialog.GetErrorCodeValue("11002"), Ui.Get<Label>(dialog, "errorMsgLbl").Text);
 
-                CONNETIONSTATE network = NetworkConnection.CheckNetwork();
-                TROUBLESHOOTSTATES[] expected =
-                {
-                    network != CONNETIONSTATE.NOT_CONNECTED ? TROUBLESHOOTSTATES.SUCCESS : TROUBLESHOOTSTATES.FAILURE,
-                    network == CONNETIONSTATE.CONNETIONSTATE_INTERNET ? TROUBLESHOOTSTATES.SUCCESS : TROUBLESHOOTSTATES.FAILURE,
-                    TROUBLESHOOTSTATES.FAILURE,
-                };
-                Assert.Equal(expected, Rows(dialog).Select(row => row.State).ToArray());
-                DataGridView grid = Ui.Get<DataGridView>(dialog, "troubleshootGrid");
-                Assert.Equal(dialog.GetPropertyValue("LICENSEERVERCONNECTION"), grid.Rows[2].Cells[1].Value);
-                Assert.Equal(dialog.GetPropertyValue("DIAGNOSIS_LICENSE_SERVER_MSG"), grid.Rows[2].Cells[2].Value);
-                Ui.Get<Button>(dialog, "btnClose").PerformClick();
-            }
+            CONNETIONSTATE network = NetworkConnection.CheckNetwork();
+            TROUBLESHOOTSTATES[] expected =
+            {
+                network != CONNETIONSTATE.NOT_CONNECTED ? TROUBLESHOOTSTATES.SUCCESS : TROUBLESHOOTSTATES.FAILURE,
+                network == CONNETIONSTATE.CONNETIONSTATE_INTERNET ? TROUBLESHOOTSTATES.SUCCESS : TROUBLESHOOTSTATES.FAILURE,
+                TROUBLESHOOTSTATES.FAILURE,
+            };
+            Assert.Equal(expected, Rows(dialog).Select(row => row.State).ToArray());
+            DataGridView grid = Ui.Get<DataGridView>(dialog, "troubleshootGrid");
+            Assert.Equal(dialog.GetPropertyValue("LICENSEERVERCONNECTION"), grid.Rows[2].Cells[1].Value);
+            Assert.Equal(dialog.GetPropertyValue("DIAGNOSIS_LICENSE_SERVER_MSG"), grid.Rows[2].Cells[2].Value);
+            Ui.Get<Button>(dialog, "btnClose").PerformClick();
         }
 
         [Theory]

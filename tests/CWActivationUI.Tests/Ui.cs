@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.Reflection;
+using System.Runtime.ExceptionServices;
 using System.Windows.Forms;
 
 [assembly: Xunit.CollectionBehavior(DisableTestParallelization = true)]
@@ -39,12 +40,13 @@ namespace CWActivationUI.Tests
         /// <summary>
         /// Runs the action; each message box met is recorded as "caption|text" and its first
         /// button (OK) pressed, each other modal form is recorded by type name, handed to
-        /// onDialog, and closed unless onDialog closed it.
+        /// onDialog, and closed unless onDialog closed it; what onDialog throws is thrown at the end.
         /// </summary>
         public static List<string> Answer(Action action, Action<Form> onDialog = null)
         {
             var seen = new List<string>();
             var handed = new HashSet<Form>();
+            Exception failure = null;
             var timer = new Timer { Interval = 200 };
             timer.Tick += (s, e) =>
             {
@@ -63,7 +65,8 @@ namespace CWActivationUI.Tests
                     // Handled outside this tick, so that the timer answers the boxes it opens.
                     f.BeginInvoke((Action)(() =>
                     {
-                        onDialog?.Invoke(f);
+                        try { onDialog?.Invoke(f); }
+                        catch (Exception ex) { failure = failure ?? ex; }
                         if (f.Visible)
                             f.Close();
                     }));
@@ -72,6 +75,8 @@ namespace CWActivationUI.Tests
             timer.Start();
             try { action(); }
             finally { timer.Stop(); timer.Dispose(); }
+            if (failure != null)
+                ExceptionDispatchInfo.Capture(failure).Throw();
             return seen;
         }
 
