@@ -397,7 +397,10 @@ namespace SearchAndDeleteReg
             // length differs from the count, which can happen if the key changes between the two
             // reads.
             if (SubKeyCount < 1 || RegKeyNames.GetLength(0) != SubKeyCount)
+            {
+                Key.Close();
                 return;
+            }
 
             // Each subkey is opened by its full path from the hive root, so that same path string
             // can be stored for later deletion.
@@ -479,7 +482,10 @@ namespace SearchAndDeleteReg
             int SubKeyCount = Key.SubKeyCount;
             string[] RegKeyNames = Key.GetSubKeyNames();
             if (SubKeyCount < 1 || RegKeyNames.GetLength(0) != SubKeyCount)
+            {
+                Key.Close();
                 return;
+            }
 
             for (int i = 0; i < SubKeyCount; i++)
             {
