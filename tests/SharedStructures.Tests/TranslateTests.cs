@@ -55,6 +55,35 @@ namespace SharedStructures.Tests
         }
 
         [Fact]
+        public void AnEmptyFirstLoadRetriesFromAParentNamedLikeACultureAndKeepsThatPath()
+        {
+            Write(Path.Combine("de", "fr"), "Classes.xml", "<classData cls_1=\"Acier\" />");
+            var translator = new IDefaultTranslator(Path.Combine(baseDir, "de", "Extra"), "French", "Classes.xml", "classData", "Name", "cls_");
+            Assert.Equal("Acier", translator.TranslateSingleValue("1"));
+            Assert.True(translator.Exists());
+        }
+
+        [Fact]
+        public void MissingFileListsNoValuesAndANewFileIsWrittenBesideAnotherRoot()
+        {
+            var translator = new IDefaultTranslator(baseDir, "French", "Classes.xml", "classData", "Name", "cls_");
+            Assert.Empty(translator.GetAllValues("classData", "cls_"));
+
+            Write("de", "Classes.xml", "<translations><other x_1=\"Eins\" /></translations>");
+            var table = new DataTable();
+            table.Columns.Add("cls_", typeof(long));
+            table.Columns.Add("Name", typeof(string));
+            table.Rows.Add(1L, "Stahl");
+            var ds = new DataSet();
+            ds.Tables.Add(table);
+            translator.CreateNewLanguageFile("German", ref ds);
+
+            var german = new IDefaultTranslator(baseDir, "German", "Classes.xml", "classData", "Name", "cls_");
+            Assert.Equal("Stahl", german.TranslateSingleValue("1"));
+            Assert.Equal("Eins", german.TranslateSingleValue("other", "x_", "1"));
+        }
+
+        [Fact]
         public void MapperListsTheLanguagesOfAFolderAndEnglishWhenNone()
         {
             Write("en", "a.xml", "<a />");

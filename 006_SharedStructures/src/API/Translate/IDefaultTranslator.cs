@@ -66,7 +66,7 @@ namespace SharedStructures.API.Translate
                     // ending in "Localization" fails the test and the empty file is kept.
                     if (PathIsLanguageDirectory(updatedPath))
                     {
-                        BaseLangPath = updatedPath;
+                        this.BaseLangPath = BaseLangPath = updatedPath;
                         Translator = new LanguageTranslator(BaseLangPath, Language, LanguageSubdirectory);
                         LangFile = Translator.GetLanguageFile(LangFileName);
                     }

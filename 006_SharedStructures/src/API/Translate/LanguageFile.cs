@@ -122,6 +122,8 @@ namespace SharedStructures.API.Translate
             var dict = new Dictionary<string, string>();
 
             var translationNode = ((XmlElement)Doc.GetElementsByTagName(node)[0]); // Get the root node
+            if (translationNode == null)
+                return dict;
 
             foreach (XmlAttribute attr in translationNode.Attributes)
             {
@@ -169,9 +171,9 @@ namespace SharedStructures.API.Translate
         private XmlNode AppendNode(string node)
         {
             XmlElement newNode = Doc.CreateElement(node);
-            // The element is appended to the document itself, so it becomes the root of a
-            // previously empty file.
-            Doc.AppendChild(newNode);
+            // The element becomes the root of a previously empty file, or a child of the root
+            // that a file already has, since a document holds only one root.
+            (Doc.DocumentElement ?? (XmlNode)Doc).AppendChild(newNode);
             return newNode;
         }
         #endregion
@@ -270,10 +272,10 @@ namespace SharedStructures.API.Translate
         #region Errors
         private static void ThrowAccessPermissionsAndDie(UnauthorizedAccessException ex, string path)
         {
-            // Shows a modal message naming the path, then ends the whole process with exit code 0,
+            // Shows a modal message naming the path, then ends the whole process with exit code 1,
             // so the calling code never continues past this point.
             MessageBox.Show("You do not have sufficient permissions to read or write to \"" + path + "\". Please contact your system administrator or verify that you have read and write access to the file and directory.");
-            Environment.Exit(0);
+            Environment.Exit(1);
         }
         #endregion
     } // End LanguageFile class
