@@ -168,7 +168,7 @@ namespace CWActivationUI
                         MessageBoxEx.Show(this, GetPropertyValue("ERRMSG_ENTER_ACTIVATIONS"), GetPropertyValue("VALID_ACTIVATION_ID_ERR_TITLE"), MessageBoxButtons.OK, MessageBoxIcon.Error);
                     }
                 }
-                else
+                else if (!chkboxAgree.Checked)
                 {
                     MessageBoxEx.Show(this, GetResActivationValue("MSG_PRIVACY_POLICY"), GetResActivationValue("PRIVACY_POLICY"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                 }

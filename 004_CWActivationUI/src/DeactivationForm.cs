@@ -71,9 +71,10 @@ namespace CWActivationUI
             loadingLbl.Hide();
             loadingPicBox.Hide();
             // These controls stay disabled while loading so the button state is never computed
-            // against a model still being filled.
+            // against a model still being filled; it is computed now that the model is full.
             radioOffline.Enabled = true;
             chkboxAgree.Enabled = true;
+            chkboxAgree_CheckedChanged(sender, e);
 
         }
         private void ProcessDeactivate()

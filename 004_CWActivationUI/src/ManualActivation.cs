@@ -33,7 +33,7 @@ namespace CWActivationUI
             dialogueState = s;
             isServer = IsServer;
             productName = ProductName;
-            this.actIdsHashSet = actIdsHashSet;
+            this.actIdsHashSet = actIdsHashSet ?? new HashSet<string>();
         }
 
         #endregion

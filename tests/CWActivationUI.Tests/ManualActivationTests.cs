@@ -106,6 +106,14 @@ namespace CWActivationUI.Tests
             typeof(ParentForm).Assembly.EntryPoint.Invoke(null, new object[] { new[] { "2", "1", "false", "TestProduct", "100", "50" } });
             timer.Dispose();
             Assert.False(canSave);
+
+            // Opened with no id set at all, as its optional argument allows.
+            using (var form = new ManualActivation(State.ACTIVATION_STATE, false, "TestProduct", 100, 50))
+            {
+                form.Show();
+                Assert.Equal(Resources.TITLE_ACTIVATIONFORM, form.Text);
+                Assert.False(Ui.Get<Button>(form, "btnSave").Enabled);
+            }
         }
     }
 }
