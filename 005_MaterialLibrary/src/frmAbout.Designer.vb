@@ -55,7 +55,7 @@ Partial Class frmAbout
         '
         Me.linkWebsite.AutoSize = True
         Me.linkWebsite.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.linkWebsite.LinkArea = New System.Windows.Forms.LinkArea(25, 32)
+        Me.linkWebsite.LinkArea = New System.Windows.Forms.LinkArea(0, 24)
         Me.linkWebsite.Location = New System.Drawing.Point(15, 154)
         Me.linkWebsite.Name = "linkWebsite"
         Me.linkWebsite.Size = New System.Drawing.Size(191, 21)

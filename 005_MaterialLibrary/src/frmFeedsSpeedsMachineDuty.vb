@@ -75,6 +75,7 @@ Public Class frmFeedsSpeedsMachineDuty
             ' Answering No leaves the dialog open with the name kept.
             If MsgBox(MessageConfirmAdd, vbYesNo) = vbYes Then
                 Dim msvc As New MaterialFeedSpeedService()
+                Dim added As Boolean = False
 
                 '----------------------------
                 ' New style code, added Nov 2020
@@ -88,16 +89,19 @@ Public Class frmFeedsSpeedsMachineDuty
                     ' Task.Run keeps the UI responsive. Exceptions thrown by AddDutyClass
                     ' resurface at Await and are caught below.
                     Await Task.Run(Sub() msvc.AddDutyClass(txtClassName.Text, machineDutyID, progress, MessageStatusDuplicateDutyProgress))
+                    added = True
                 Catch ex As Exception
                     MsgBox(MessageWarningFailedAdd, vbExclamation)
                 End Try
 
                 ' Reached after either success or a caught failure, so the form is always
-                ' re-enabled and the status window closed.
+                ' re-enabled and the status window closed. After a failure the dialog stays open.
                 Me.Enabled = True
                 ps.Close()
-                MsgBox(MessageSuccessAdd)
-                Me.Close() 'close form
+                If added Then
+                    MsgBox(MessageSuccessAdd)
+                    Me.Close() 'close form
+                End If
             End If
         Else
             Me.Close() 'close form

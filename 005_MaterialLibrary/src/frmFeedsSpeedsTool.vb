@@ -145,7 +145,15 @@ Public Class frmFeedsSpeedsTool
             ' Disabling the form blocks a second click while the background task runs.
             Me.Enabled = False
             progress.Show()
-            Await Task.Run(Sub() MaterialFeedSpeedService.AddTool(originalToolNameID, txtToolName.Text, passMaterialID, passMachineDutyID, opID, updator, MessageProgressToolAdd))
+            Try
+                Await Task.Run(Sub() MaterialFeedSpeedService.AddTool(originalToolNameID, txtToolName.Text, passMaterialID, passMachineDutyID, opID, updator, MessageProgressToolAdd))
+            Catch ex As Exception
+                ' A failure is reported and the dialog stays open.
+                Me.Enabled = True
+                progress.Close()
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return
+            End Try
             Me.Enabled = True
             progress.Close()
 
@@ -158,7 +166,14 @@ Public Class frmFeedsSpeedsTool
                 Me.Enabled = False
                 progress.Show()
                 ' DeleteTool takes the material ID first, unlike AddTool; keep the argument order.
-                Await Task.Run(Sub() MaterialFeedSpeedService.DeleteTool(passMaterialID, originalToolNameID, passMachineDutyID, opID, updator, MessageProgressToolDelete))
+                Try
+                    Await Task.Run(Sub() MaterialFeedSpeedService.DeleteTool(passMaterialID, originalToolNameID, passMachineDutyID, opID, updator, MessageProgressToolDelete))
+                Catch ex As Exception
+                    Me.Enabled = True
+                    progress.Close()
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                    Return
+                End Try
                 Me.Enabled = True
                 progress.Close()
 

@@ -256,8 +256,8 @@ Public Class frmLibraryMaterial
     End Function
 
     Private Sub tsClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
-        ' Command-line overrides are reverted only here. FormClosing saves window placement but
-        ' leaves the api settings as they are.
+        ' Command-line overrides are reverted here and again in FormClosing, which the close box
+        ' raises alone.
         If Me.singleSession Then
             'revert settings before close when running from command line
             api.MetricMode = wasMetricMode
@@ -272,17 +272,16 @@ Public Class frmLibraryMaterial
         Dim myFrmLibMatAdd As frmLibraryMaterialAdd
 
         ' Tree levels are 0 root, 1 shop (Tag is the shop ID), 2 material (Tag is the material
-        ' ID), 3 stock under a material. With the root selected the shop defaults to 1. This
-        ' handler assumes a node is selected.
+        ' ID), 3 stock under a material. With the root or no node selected the shop defaults to 1.
         iShop = 1
 
-        If Me.tvMaterial.SelectedNode.Level = 1 Then
+        If Me.tvMaterial.SelectedNode?.Level = 1 Then
             iShop = CInt(Me.tvMaterial.SelectedNode.Tag)
         End If
-        If Me.tvMaterial.SelectedNode.Level = 2 Then
+        If Me.tvMaterial.SelectedNode?.Level = 2 Then
             iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Tag)
         End If
-        If Me.tvMaterial.SelectedNode.Level = 3 Then
+        If Me.tvMaterial.SelectedNode?.Level = 3 Then
             iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Parent.Tag)
         End If
 
@@ -301,7 +300,7 @@ Public Class frmLibraryMaterial
         Else
             ' Only level-2 nodes carry a material ID, so selecting a shop or stock node shows the
             ' select-a-material warning.
-            If Me.tvMaterial.SelectedNode.Level = 2 Then
+            If Me.tvMaterial.SelectedNode?.Level = 2 Then
                 If MsgBox(MessageConfirmDelete, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     MaterialLibraryCOM.MaterialService.DeleteMaterial(CType(Me.tvMaterial.SelectedNode.Tag, Long))
                     fillPage()
@@ -546,6 +545,10 @@ Public Class frmLibraryMaterial
 
     Private Sub frmLibraryMaterial_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SaveWindowSettings()
+        If Me.singleSession Then
+            api.MetricMode = wasMetricMode
+            api.ApplicationSetting = wasApplicationSetting
+        End If
     End Sub
 
     Private Sub tsbAbout_Click(sender As Object, e As EventArgs) Handles tsbAbout.Click
@@ -617,12 +620,18 @@ Public Class frmLibraryMaterial
                 pStatus.Show()
 
                 'import results is a list of materials that failed to import
-                Dim importResults As List(Of Exception) = Await Task.Run(Of List(Of Exception))(
-                Function()
-                    ' The import runs on a worker thread so the form and the progress window keep
-                    ' repainting during the Await.
-                    Return MaterialLibraryCOM.FeedsSpeedsService.importSFData(progress, True, MessageStatusUpdateImportProgress, machineDictionary, toolDictionary)
-                End Function)
+                Dim importResults As List(Of Exception)
+                Try
+                    importResults = Await Task.Run(Of List(Of Exception))(
+                    Function()
+                        ' The import runs on a worker thread so the form and the progress window keep
+                        ' repainting during the Await.
+                        Return MaterialLibraryCOM.FeedsSpeedsService.importSFData(progress, True, MessageStatusUpdateImportProgress, machineDictionary, toolDictionary)
+                    End Function)
+                Catch ex As Exception
+                    ' An import that throws is reported as a failed one.
+                    importResults = New List(Of Exception) From {ex}
+                End Try
 
                 If importResults.Count > 0 Then
                     ' Partial failure is reported, but the completion message and tree reload

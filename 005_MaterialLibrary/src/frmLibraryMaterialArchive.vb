@@ -104,10 +104,10 @@ Public Class frmLibraryMaterialArchive
 
         ' Inside this block a leading dot refers to the progress window.
         With New ProgressStatus()
-            ' Do the actual Import:
-            ImportMaterialsService.ImportMaterialFromArchive(matName)
-
             Try
+                ' Do the actual Import:
+                ImportMaterialsService.ImportMaterialFromArchive(matName)
+
                 ' Disabling the form stops a second install from starting while this one is
                 ' awaited, and it is enabled again on both the success and failure paths.
                 Me.Enabled = False

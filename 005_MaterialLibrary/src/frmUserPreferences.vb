@@ -69,7 +69,8 @@ Public Class frmUserPreferences
         ' MetricMode is true only when the selected item is the literal "Metric"; the unit items
         ' are never passed through the translator.
         api.MetricMode = cboNumberSystem.SelectedItem.Equals("Metric")
-        api.ApplicationSetting = cboApplication.SelectedItem.ToString
+        ' With nothing chosen (a stored value the list does not hold) the stored one stays.
+        api.ApplicationSetting = If(cboApplication.SelectedItem, api.ApplicationSetting).ToString
         api.Language = cboLanguage.SelectedItem
 
         ' OK tells the caller the settings were stored; Cancel leaves them untouched.

@@ -109,4 +109,49 @@ Public Class FeedsSpeedsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ANewDutyOrToolTheDatabaseRefusesIsReportedAndItsDialogStaysOpen()
+        UI.Run(Sub()
+                   Using db As New TestDatabase(), library As New frmLibraryMaterial()
+                       library.Show()
+                       db.Scalar("CREATE TRIGGER refuseDuty BEFORE INSERT ON MaterialDuty BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       db.Scalar("CREATE TRIGGER refuseTool BEFORE INSERT ON MaterialToolName BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       db.Scalar("CREATE TRIGGER refuseDelete BEFORE DELETE ON MaterialSpeedFeed BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       Using dialogs As New Dialogs(DialogStep.OnForm(Of frmFeedsSpeeds)(
+                           Sub(fs)
+                               fs.btnNewDuty.PerformClick()
+                               fs.btnAddTool.PerformClick()
+                               fs.btnDeleteTool.PerformClick()
+                               fs.btnClose.PerformClick()
+                           End Sub),
+                           DialogStep.OnForm(Of frmFeedsSpeedsMachineDuty)(
+                           Sub(duty)
+                               duty.txtClassName.Text = "Extra Heavy Duty"
+                               duty.btnCreate.PerformClick()
+                           End Sub),
+                           DialogStep.Answer(DialogResult.Yes),
+                           DialogStep.Answer(DialogResult.OK),
+                           DialogStep.OnForm(Of frmFeedsSpeedsMachineDuty)(Sub(duty) duty.btnCancel.PerformClick(), again:=True),
+                           DialogStep.OnForm(Of frmFeedsSpeedsTool)(
+                           Sub(tool)
+                               tool.txtToolName.Text = "Cobalt End Mill"
+                               tool.btnAction.PerformClick()
+                           End Sub),
+                           DialogStep.Answer(DialogResult.OK),
+                           DialogStep.OnForm(Of frmFeedsSpeedsTool)(Sub(tool) tool.btnCancel.PerformClick(), again:=True),
+                           DialogStep.OnForm(Of frmFeedsSpeedsTool)(Sub(tool) tool.btnAction.PerformClick()),
+                           DialogStep.Answer(DialogResult.Yes),
+                           DialogStep.Answer(DialogResult.OK),
+                           DialogStep.OnForm(Of frmFeedsSpeedsTool)(Sub(tool) tool.btnCancel.PerformClick(), again:=True))
+                           library.tsbFeedsandSpeeds.PerformClick()
+                           dialogs.WaitDone()
+                           Assert.Equal("Ran into an issue while adding this class.", dialogs.Messages(1))
+                           Assert.Equal(5, dialogs.Messages.Count)
+                           Assert.DoesNotContain(dialogs.Messages, Function(m) m.Contains("successfully"))
+                       End Using
+                       Assert.Equal(0L, CLng(db.Scalar("SELECT COUNT(*) FROM MaterialToolName WHERE ToolName = 'Cobalt End Mill'")))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class

@@ -100,6 +100,19 @@ Public Class ProgramTests
                        Dim id As Long = db.MaterialID("316 Stainless")
                        Assert.NotNull(Node(form.tvMaterial, "Stainless Steel", "316 Stainless"))
                        Assert.Equal(250.0, CDbl(db.Scalar("SELECT Value1 FROM MaterialSpeedFeed WHERE MaterialID = @p0 AND ToolNameID = 8 AND MaterialDutyID = 2 AND OpID = 9", id)))
+
+                       db.Scalar("CREATE TRIGGER refuse BEFORE INSERT ON ImportMaterial BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       Using dialogs As New Dialogs(DialogStep.OnForm(Of frmLibraryMaterialArchive)(
+                                                    Sub(archive)
+                                                        archive.dgArchive.CurrentCell = archive.dgArchive.Rows(0).Cells(0)
+                                                        archive.tsbInstall.PerformClick()
+                                                    End Sub),
+                                                    DialogStep.Answer(DialogResult.Yes), DialogStep.Answer(DialogResult.OK),
+                                                    DialogStep.OnForm(Of frmLibraryMaterialArchive)(Sub(archive) archive.tsbClose.PerformClick(), again:=True))
+                           form.tsbArchive.PerformClick()
+                           dialogs.WaitDone()
+                           Assert.Equal({"Are you sure you wish to install '1045 Steel'?", "Failed to import 1045 Steel from Archive."}, dialogs.Messages)
+                       End Using
                    End Using
                End Sub)
     End Sub
@@ -138,6 +151,19 @@ Public Class ProgramTests
                            Assert.Equal({"Failed to connect to Database. Please check your connection and try again."}, dialogs.Messages)
                            Assert.NotNull(Node(form.tvMaterial, "Aluminum", "6061-T6 Aluminum"))
                        End Using
+
+                       ' A stored application the list does not hold, saved without choosing one.
+                       saved.ApplicationSetting = "Other"
+                       Using form As New frmLibraryMaterial(), dialogs As New Dialogs(DialogStep.OnForm(Of frmUserPreferences)(
+                           Sub(prefs)
+                               prefs.cboNumberSystem.SelectedItem = "Imperial"
+                               prefs.btnSave.PerformClick()
+                           End Sub))
+                           form.Show()
+                           form.tsbSettings.PerformClick()
+                           dialogs.WaitDone()
+                       End Using
+                       Assert.False(saved.MetricMode)
                    End Using
                End Sub)
     End Sub
@@ -151,6 +177,7 @@ Public Class ProgramTests
                        Using dialogs As New Dialogs(DialogStep.OnForm(Of frmAbout)(
                            Sub(about)
                                Assert.Equal(version, about.labelVersion.Text)
+                               Assert.InRange(about.linkWebsite.LinkArea.Start + about.linkWebsite.LinkArea.Length, 1, about.linkWebsite.Text.Length)
                                about.Close()
                            End Sub))
                            form.tsbAbout.PerformClick()
@@ -221,6 +248,14 @@ Public Class ProgramTests
                            form.tsbClose.PerformClick()
                        End Using
                        Assert.True(db.Api.MetricMode)
+                       Assert.Equal("Default", db.Api.ApplicationSetting)
+
+                       ' Closed by the window's close box.
+                       Using form As New frmLibraryMaterial()
+                           form.Show()
+                           StartWith(form, "MaterialLibrary.exe", "/mes")
+                           form.Close()
+                       End Using
                        Assert.Equal("Default", db.Api.ApplicationSetting)
                    End Using
                End Sub)
