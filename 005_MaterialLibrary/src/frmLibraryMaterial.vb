@@ -225,7 +225,7 @@ Public Class frmLibraryMaterial
                 Case "metric"
                     measure = "metric"
             End Select
-            ' Only a recognised unit sets singleSession, so the Close button can put the stored
+            ' Only a recognised unit sets singleSession, so closing the window can put the stored
             ' setting back.
             If measure.Equals("imperial") Or measure.Equals("metric") Then
                 singleSession = True
@@ -256,14 +256,7 @@ Public Class frmLibraryMaterial
     End Function
 
     Private Sub tsClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
-        ' Command-line overrides are reverted here and again in FormClosing, which the close box
-        ' raises alone.
-        If Me.singleSession Then
-            'revert settings before close when running from command line
-            api.MetricMode = wasMetricMode
-            api.ApplicationSetting = wasApplicationSetting
-        End If
-
+        ' Command-line overrides are reverted in FormClosing, which this and the close box raise.
         Me.Close()
     End Sub
 
@@ -546,6 +539,7 @@ Public Class frmLibraryMaterial
     Private Sub frmLibraryMaterial_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SaveWindowSettings()
         If Me.singleSession Then
+            'revert settings before close when running from command line
             api.MetricMode = wasMetricMode
             api.ApplicationSetting = wasApplicationSetting
         End If
