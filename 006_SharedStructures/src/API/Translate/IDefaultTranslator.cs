@@ -133,8 +133,8 @@ namespace SharedStructures.API.Translate
         /// </summary>
         public string CreateNewLanguageFile(string language, ref System.Data.DataSet BaseDataSet)
         {
-            var Translator1 = new LanguageTranslator(BaseLangPath, language, LanguageSubdirectory);
-            var langFile = Translator1.GetLanguageFile(LangFileName);
+            var translator = new LanguageTranslator(BaseLangPath, language, LanguageSubdirectory);
+            var langFile = translator.GetLanguageFile(LangFileName);
             langFile.SetDataSet(ref BaseDataSet, NodeName, FieldNameKey, FieldIDKey);
 
             return langFile.FilePath;
@@ -145,8 +145,8 @@ namespace SharedStructures.API.Translate
         /// </summary>
         protected string CreateNewLanguageFileAdvanced(string language, ref System.Data.DataSet BaseDataSet, string[] FieldNameKeys)
         {
-            var Translator1 = new LanguageTranslator(BaseLangPath, language, LanguageSubdirectory);
-            var langFile = Translator1.GetLanguageFile(LangFileName);
+            var translator = new LanguageTranslator(BaseLangPath, language, LanguageSubdirectory);
+            var langFile = translator.GetLanguageFile(LangFileName);
             langFile.SetDataSet(ref BaseDataSet, NodeName, FieldNameKeys, FieldIDKey);
 
             return langFile.FilePath;
