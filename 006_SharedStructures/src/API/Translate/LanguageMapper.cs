@@ -98,9 +98,9 @@ namespace SharedStructures.API.Translate
                 {
                     // Each folder's name is read as a culture name; a name the lookup rejects
                     // throws and is skipped, so such folders do not appear in the list.
-                    var culture = CultureInfo.GetCultureInfo(Path.GetFileName(directory)).EnglishName;
+                    var languageName = CultureInfo.GetCultureInfo(Path.GetFileName(directory)).EnglishName;
 
-                    languages.Add(culture);
+                    languages.Add(languageName);
                 }
                 catch (Exception ex)
                 {
