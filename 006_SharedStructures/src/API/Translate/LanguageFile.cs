@@ -147,8 +147,8 @@ namespace SharedStructures.API.Translate
         /// </summary>
         private void SetValue(string node, string key, string value)
         {
-            var existingNode = Doc.GetElementsByTagName(node);
-            var translationNode = existingNode.Count < 1? (XmlElement)AppendNode(node) : (XmlElement)existingNode[0];
+            var existingNodes = Doc.GetElementsByTagName(node);
+            var translationNode = existingNodes.Count < 1? (XmlElement)AppendNode(node) : (XmlElement)existingNodes[0];
             XmlAttribute attr = translationNode.GetAttributeNode(key) ?? AppendAttribute(translationNode, key);
 
             attr.Value = value;
@@ -162,10 +162,10 @@ namespace SharedStructures.API.Translate
         #endregion
 
         #region Appenders
-        private XmlAttribute AppendAttribute(XmlElement root, string key)
+        private XmlAttribute AppendAttribute(XmlElement element, string key)
         {
             XmlAttribute xmlAttribute = Doc.CreateAttribute(key);
-            root.Attributes.Append(xmlAttribute);
+            element.Attributes.Append(xmlAttribute);
             return xmlAttribute;
         }
         private XmlNode AppendNode(string node)
