@@ -75,7 +75,7 @@ namespace SearchAndDeleteReg
             this.cwversion_combo.Name = "cwversion_combo";
             this.cwversion_combo.Size = new System.Drawing.Size(193, 21);
             this.cwversion_combo.TabIndex = 2;
-            this.cwversion_combo.SelectedIndexChanged += new System.EventHandler(this.comboBox1_SelectedIndexChanged);
+            this.cwversion_combo.SelectedIndexChanged += new System.EventHandler(this.cwversion_combo_SelectedIndexChanged);
             // 
             // textBox1
             // 

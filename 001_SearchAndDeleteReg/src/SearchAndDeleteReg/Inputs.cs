@@ -27,7 +27,7 @@ namespace SearchAndDeleteReg
 
         }
 
-        private void comboBox1_SelectedIndexChanged(object sender, EventArgs e)
+        private void cwversion_combo_SelectedIndexChanged(object sender, EventArgs e)
         {
 
         }
