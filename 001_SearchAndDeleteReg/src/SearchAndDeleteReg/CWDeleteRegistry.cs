@@ -271,9 +271,6 @@ namespace SearchAndDeleteReg
         //-------------------------------------------------------------------------------
         private void DeleteCWToolbarKeysInSWReg(string isSWVersion, ref string osKeysDeleted)
         {
-            // os refers to the same current-user hive object as m_BaseRegistryKey, not to a newly
-            // opened key.
-            RegistryKey os = m_BaseRegistryKey;
             // Collection runs before any deletion. Twelve lookups fill one list: first under the
             // host program's own root, then under the combined-name root. For each root, the plain
             // Software path is searched and then the Wow6432Node path, covering the assembly and
@@ -333,12 +330,12 @@ namespace SearchAndDeleteReg
                 string sKeyToDelete = lsCATKeysToDelete[k];
                 // The key is reopened so that one that no longer exists is skipped instead of
                 // being passed to DeleteSubKeyTree, which throws on a missing key.
-                RegistryKey RegKey = os.OpenSubKey(sKeyToDelete);
+                RegistryKey RegKey = m_BaseRegistryKey.OpenSubKey(sKeyToDelete);
                 if (RegKey != null)
                 {
                     // Removes the key together with all its subkeys and values. An exception
                     // raised here is not caught in this class.
-                    os.DeleteSubKeyTree(sKeyToDelete);
+                    m_BaseRegistryKey.DeleteSubKeyTree(sKeyToDelete);
                     sKeysDeleted = sKeysDeleted + sKeyToDelete + "\n";
                     RegKey.Close();
                 }
@@ -360,7 +357,6 @@ namespace SearchAndDeleteReg
         //-------------------------------------------------------------------------------	
         private void GetCommandManagerKeys(string isSWVersion, string sContext, ref List<string> oListCATKeysToDelete, bool ibWow6432Node, bool ibCAMSolids)
         {
-            RegistryKey os = m_BaseRegistryKey;
             // Replace drops the host name and its following space but keeps the year, forming the
             // combined-name root shown in the trailing comment.
             string sSWVerCAMSolids = isSWVersion.Replace("SolidWorks ", "CAMWorksSolids");// CAMWorksSolids2023
@@ -387,7 +383,7 @@ namespace SearchAndDeleteReg
                     sSubKey = @"Software\SolidWorks" + "\\";
             }
             sSubKey = sSubKey + isSWVersion + "\\User Interface\\CommandManager" + "\\" + sContext;
-            RegistryKey Key = os.OpenSubKey(sSubKey);
+            RegistryKey Key = m_BaseRegistryKey.OpenSubKey(sSubKey);
             // If this user never ran that host version, the key does not exist and nothing is
             // added.
             if (Key == null) return;
@@ -406,10 +402,9 @@ namespace SearchAndDeleteReg
             // can be stored for later deletion.
             for (int i = 0; i < SubKeyCount; i++)
             {
-                RegistryKey localregkey = os;
                 string sKeyName = sSubKey;
                 sKeyName = sKeyName + @"\" + RegKeyNames[i];
-                RegistryKey localkey = localregkey.OpenSubKey(sKeyName);
+                RegistryKey localkey = m_BaseRegistryKey.OpenSubKey(sKeyName);
 
                 if (localkey != null)
                 {
@@ -458,7 +453,6 @@ namespace SearchAndDeleteReg
         /// </summary>
         private void GetCustomAPIToolbarKeys(string isSWVersion, ref List<string> oListCATKeysToDelete, bool ibWow6432Node, bool ibCAMSolids)
         {
-            RegistryKey os = m_BaseRegistryKey;
             string sSWVerCAMSolids = isSWVersion.Replace("SolidWorks ", "CAMWorksSolids");// CAMWorksSolids2023
 
             string sSubKey = "";
@@ -477,7 +471,7 @@ namespace SearchAndDeleteReg
                     sSubKey = @"Software\SolidWorks" + "\\";
             }
             sSubKey = sSubKey + isSWVersion + "\\User Interface\\Custom API Toolbars";
-            RegistryKey Key = os.OpenSubKey(sSubKey);
+            RegistryKey Key = m_BaseRegistryKey.OpenSubKey(sSubKey);
             if (Key == null) return;
             int SubKeyCount = Key.SubKeyCount;
             string[] RegKeyNames = Key.GetSubKeyNames();
@@ -489,10 +483,9 @@ namespace SearchAndDeleteReg
 
             for (int i = 0; i < SubKeyCount; i++)
             {
-                RegistryKey localregkey = os;
                 string sKeyName = sSubKey;
                 sKeyName = sKeyName + @"\" + RegKeyNames[i];
-                RegistryKey localkey = localregkey.OpenSubKey(sKeyName);
+                RegistryKey localkey = m_BaseRegistryKey.OpenSubKey(sKeyName);
 
                 if (localkey != null)
                 {
