@@ -258,8 +258,7 @@ namespace SearchAndDeleteReg
             // rather than one box per version.
             if (m_bShowMsg)
             {
-                string Caption = "CAMWorks";
-                MessageBox.Show(sKeysDeleted, Caption,
+                MessageBox.Show(sKeysDeleted, "CAMWorks",
                                     MessageBoxButtons.OK);
             }
         }
@@ -408,10 +407,9 @@ namespace SearchAndDeleteReg
 
                 if (localkey != null)
                 {
-                    string sDefault = "";
                     // When RefName is missing, GetValue returns the supplied default instead of
                     // null, so ToString does not fail.
-                    string value = localkey.GetValue("RefName", sDefault,
+                    string value = localkey.GetValue("RefName", "",
                             RegistryValueOptions.None).ToString();
                     bool bDelete = false;
                     // A case-sensitive substring match: any RefName that contains the version
@@ -489,10 +487,9 @@ namespace SearchAndDeleteReg
 
                 if (localkey != null)
                 {
-                    string sDefault = "";
                     // A key is listed only when its Title contains the version string, compared
                     // case-sensitively.
-                    if (localkey.GetValue("Title", sDefault,
+                    if (localkey.GetValue("Title", "",
                             RegistryValueOptions.None).ToString().Contains(m_sCWVersion))
                         oListCATKeysToDelete.Add(sKeyName);
 
