@@ -237,11 +237,10 @@ namespace SearchAndDeleteReg
             // Each entry is a host name, a space and a year. The callees build registry paths from
             // it and swap out that prefix, so the entries must keep this shape.
             GetSupportedSolidWorksVersions(ref SWVerionListLocal);
-            int k = SWVerionListLocal.Count;
             // The report grows by one heading per host version, followed by either that version's
             // deleted paths or the no-key note.
             string sKeysDeleted = "Keys Deleted :" + "\n\n";
-            for (k = 0; k < SWVerionListLocal.Count; k++)
+            for (int k = 0; k < SWVerionListLocal.Count; k++)
             {
                 string sSWversion = SWVerionListLocal[k];
                 // Empty entries are skipped so that no registry path is built from an empty
