@@ -320,9 +320,9 @@ namespace SearchAndDeleteReg
             // Collects only the paths that were actually removed.
             string sKeysDeleted = "";
 
-            // k1 counts candidates, not successful deletions, and it is what selects the message
+            // nKeysFound counts candidates, not successful deletions, and it is what selects the message
             // below.
-            int k1 = lsCATKeysToDelete.Count;
+            int nKeysFound = lsCATKeysToDelete.Count;
             for (int k = 0; k < lsCATKeysToDelete.Count; k++)
             {
                 string sKeyToDelete = lsCATKeysToDelete[k];
@@ -339,10 +339,10 @@ namespace SearchAndDeleteReg
                 }
             }
 
-            // With k1 = 3 and all three keys present, the output is three path lines. If
+            // With nKeysFound = 3 and all three keys present, the output is three path lines. If
             // candidates were found but none could still be opened, the output is an empty string
             // rather than the no-key note.
-            if (k1 > 0)
+            if (nKeysFound > 0)
                 osKeysDeleted = sKeysDeleted;
             else
                 osKeysDeleted = "	No CAMWorks key to be deleted.";
