@@ -56,7 +56,7 @@ namespace MatLibDBConverter
                 {
 
                     // A DBNull name turns into an empty string here rather than throwing.
-                    string tableName = (string)dr["TABLE_NAME"].ToString().Trim();
+                    string tableName = dr["TABLE_NAME"].ToString().Trim();
                     // The match is case-sensitive, so only names starting with exactly "MSys" are
                     // skipped.
                     if (tableName.StartsWith("MSys")) // no need to try to move system tables in case they are not editable
