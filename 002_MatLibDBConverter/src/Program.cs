@@ -84,8 +84,8 @@ namespace MatLibDBConverter
                         // If the columns schema has no COLUMN_NAME column, the indexer returns
                         // null and reading Ordinal throws. That sends this table to the error log
                         // instead of copying it.
-                        DataTable dc = connection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, new object[] { null, null, tableName });
-                        int exi = dc.Columns["COLUMN_NAME"].Ordinal;
+                        DataTable columns = connection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, new object[] { null, null, tableName });
+                        int columnNameOrdinal = columns.Columns["COLUMN_NAME"].Ordinal;
                         
                         // SELECT INTO with IN 'path' creates the table in the destination file and
                         // copies every row from the source table. Single quotes in the path are
