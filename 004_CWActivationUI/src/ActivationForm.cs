@@ -484,7 +484,7 @@ namespace CWActivationUI
             string path = "CWLicenseMgr.chm";
             // The same help topic, 1016, is opened by the F1 handler in ActivationForm_KeyUp. Keep
             // the two in step.
-            Help.ShowHelp(this, path, HelpNavigator.TopicId, "1016");
+            Help.ShowHelp(this, path, HelpNavigator.TopicId, ChmHelpConstants.IDH_CAMWORKS_PRODUCT_ACTIVATION);
         }
 
         private bool CheckForActivationIDState(ref HashSet<string> actIds)
@@ -555,7 +555,7 @@ namespace CWActivationUI
             if (e.KeyCode.ToString() == "F1")
             {
                 string path = "CWLicenseMgr.chm";
-                Help.ShowHelp(this, path, HelpNavigator.TopicId, "1016");
+                Help.ShowHelp(this, path, HelpNavigator.TopicId, ChmHelpConstants.IDH_CAMWORKS_PRODUCT_ACTIVATION);
             }
         }
     }

@@ -232,7 +232,7 @@ namespace CWActivationUI
         {
             String pPathName;
             pPathName = "CWLicenseMgr.chm";
-            Help.ShowHelp(this, pPathName, HelpNavigator.TopicId, "1019");           //Deactivate
+            Help.ShowHelp(this, pPathName, HelpNavigator.TopicId, ChmHelpConstants.IDH_DEACTIVATE_LICENSE);           //Deactivate
         }
         private void DeactivationForm_VisibleChanged(object sender, EventArgs e)
         {
@@ -253,7 +253,7 @@ namespace CWActivationUI
             {
                 String pPathName;
                 pPathName = "CWLicenseMgr.chm";
-                Help.ShowHelp(this, pPathName, HelpNavigator.TopicId, "1019");           //Deactivate
+                Help.ShowHelp(this, pPathName, HelpNavigator.TopicId, ChmHelpConstants.IDH_DEACTIVATE_LICENSE);           //Deactivate
             }
         }
     }

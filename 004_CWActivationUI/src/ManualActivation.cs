@@ -359,11 +359,11 @@ namespace CWActivationUI
             // same mapping, so the two must be changed together.
             switch (dialogueState)
             {
-                case State.ACTIVATION: topicID = "1022";
+                case State.ACTIVATION: topicID = ChmHelpConstants.IDH_PRODUCT_ACTIVATION_MANUAL;
                     break;
-                case State.DEACTIVATION: topicID = "1020";
+                case State.DEACTIVATION: topicID = ChmHelpConstants.IDH_PRODUCT_DEACTIVATION_MANUAL;
                     break;
-                case State.REACTIVATION: topicID = "1021";
+                case State.REACTIVATION: topicID = ChmHelpConstants.IDH_PRODUCT_REACTIVATION_MANUAL;
                     break;
             }
             string CHMFilePath = "CWLicenseMgr.chm";
@@ -406,13 +406,13 @@ namespace CWActivationUI
                 switch (dialogueState)
                 {
                     case State.ACTIVATION:
-                        topicID = "1022";
+                        topicID = ChmHelpConstants.IDH_PRODUCT_ACTIVATION_MANUAL;
                         break;
                     case State.DEACTIVATION:
-                        topicID = "1020";
+                        topicID = ChmHelpConstants.IDH_PRODUCT_DEACTIVATION_MANUAL;
                         break;
                     case State.REACTIVATION:
-                        topicID = "1021";
+                        topicID = ChmHelpConstants.IDH_PRODUCT_REACTIVATION_MANUAL;
                         break;
                 }
                 string CHMFilePath = "CWLicenseMgr.chm";

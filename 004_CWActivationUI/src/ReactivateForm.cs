@@ -340,7 +340,7 @@ namespace CWActivationUI
         private void btnHelp_Click(object sender, EventArgs e)
         {
             string strHelpFile = "CWLicenseMgr.chm";
-            Help.ShowHelp(this, strHelpFile, HelpNavigator.TopicId, "1018");
+            Help.ShowHelp(this, strHelpFile, HelpNavigator.TopicId, ChmHelpConstants.IDH_REACTIVATE_LICENSE);
         }
 
         private void radioOffline_CheckedChanged(object sender, EventArgs e)
@@ -396,7 +396,7 @@ namespace CWActivationUI
             if (e.KeyCode.ToString() == "F1")
             {
                 string strHelpFile = "CWLicenseMgr.chm";
-                Help.ShowHelp(this, strHelpFile, HelpNavigator.TopicId, "1018");
+                Help.ShowHelp(this, strHelpFile, HelpNavigator.TopicId, ChmHelpConstants.IDH_REACTIVATE_LICENSE);
             }
         }
     }
