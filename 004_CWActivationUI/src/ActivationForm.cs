@@ -552,7 +552,7 @@ namespace CWActivationUI
 
         private void ActivationForm_KeyUp(object sender, KeyEventArgs e)
         {
-            if (e.KeyCode.ToString() == "F1")
+            if (e.KeyCode == Keys.F1)
             {
                 string path = "CWLicenseMgr.chm";
                 Help.ShowHelp(this, path, HelpNavigator.TopicId, ChmHelpConstants.IDH_CAMWORKS_PRODUCT_ACTIVATION);

@@ -247,9 +247,8 @@ namespace CWActivationUI
 
         private void DeactivationForm_KeyUp(object sender, KeyEventArgs e)
         {
-            // The key code is compared by name; 1019 is the help topic shared with the Help
-            // button.
-            if (e.KeyCode.ToString() == "F1")
+            // F1 opens help topic 1019, the one shared with the Help button.
+            if (e.KeyCode == Keys.F1)
             {
                 String pPathName;
                 pPathName = "CWLicenseMgr.chm";

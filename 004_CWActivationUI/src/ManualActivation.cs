@@ -400,7 +400,7 @@ namespace CWActivationUI
         private void ManualActivation_KeyUp(object sender, KeyEventArgs e)
         {
             // F1 opens the same help topic as the Help button for the current state.
-            if (e.KeyCode.ToString() == "F1")
+            if (e.KeyCode == Keys.F1)
             {
                 string topicID = "";
                 switch (dialogueState)

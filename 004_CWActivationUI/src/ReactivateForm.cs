@@ -393,7 +393,7 @@ namespace CWActivationUI
         private void ReactivateForm_KeyUp(object sender, KeyEventArgs e)
         {
             // F1 opens the same help topic as the Help button.
-            if (e.KeyCode.ToString() == "F1")
+            if (e.KeyCode == Keys.F1)
             {
                 string strHelpFile = "CWLicenseMgr.chm";
                 Help.ShowHelp(this, strHelpFile, HelpNavigator.TopicId, ChmHelpConstants.IDH_REACTIVATE_LICENSE);
