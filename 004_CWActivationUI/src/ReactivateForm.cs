@@ -260,46 +260,46 @@ namespace CWActivationUI
                 // Checkbox state is shared by every row with the same column 4 value. The first
                 // row seen for a value sets the starting state, and the clicked row's toggled
                 // state then overwrites that value's entry.
-                Dictionary<string, bool?> prod = new Dictionary<string, bool?>();
+                Dictionary<string, bool?> checkedById = new Dictionary<string, bool?>();
                 // This counts rows in enumeration order and is compared with e.RowIndex. That
                 // stays valid only while rows are shown in grid order.
                 int count = 0;
-                string tempProdName = null;
+                string clickedId = null;
                 bool? updatedState = null;
                 foreach (DataGridViewRow row in productGrid.Rows)
                 {
-                    string currentProductName = (string)row.Cells[4].Value;
+                    string activationId = (string)row.Cells[4].Value;
                     bool currentCBstate = (bool)((DataGridViewCheckBoxCell)row.Cells["chk"]).Value;
 
                     if (count == e.RowIndex)
                     {
-                        // this section will get the state and the product's name for the row that was just clicked
+                        // this section will get the state and the activation id for the row that was just clicked
                         updatedState = !currentCBstate;
-                        tempProdName = currentProductName;
+                        clickedId = activationId;
                     }
 
-                    // this will go through and mark all of the check boxes for each product that was selected
-                    if (!prod.ContainsKey(currentProductName))
+                    // this will go through and mark all of the check boxes for each activation id that was selected
+                    if (!checkedById.ContainsKey(activationId))
                     {
-                        prod.Add(currentProductName, currentCBstate);
+                        checkedById.Add(activationId, currentCBstate);
                     }
                     count++;
                 }
 
                 // updates the state of the clicked check box
-                prod[tempProdName] = updatedState;
+                checkedById[clickedId] = updatedState;
 
                 // iterating through all of the products (rows) and checking/unchecking their check boxes
                 foreach (DataGridViewRow row in productGrid.Rows)
                 {
-                    bool? currentProductState = null;
-                    string prodName = (string)row.Cells[4].Value;
-                    prod.TryGetValue(prodName, out currentProductState);
+                    bool? idChecked = null;
+                    string activationId = (string)row.Cells[4].Value;
+                    checkedById.TryGetValue(activationId, out idChecked);
 
-                    ((DataGridViewCheckBoxCell)row.Cells["chk"]).Value = currentProductState.HasValue ? currentProductState : false;
+                    ((DataGridViewCheckBoxCell)row.Cells["chk"]).Value = idChecked.HasValue ? idChecked : false;
                     // This is evaluated on each row, but it gives the same answer every time
-                    // because it depends only on prod and the agreement box.
-                    if (prod.ContainsValue(true) && chkboxAgree.Checked)
+                    // because it depends only on checkedById and the agreement box.
+                    if (checkedById.ContainsValue(true) && chkboxAgree.Checked)
                     {
                         btnReactivate.Enabled = true;
                     }
