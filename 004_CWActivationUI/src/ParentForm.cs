@@ -106,14 +106,14 @@ namespace CWActivationUI
             return text;
         }
 
-        public void FillData(DataGridView productGrid1,Product productModel)
+        public void FillData(DataGridView productGrid,Product productModel)
         {
-            productGrid1.DataSource = productModel.dt;
-            productGrid1.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
-            productGrid1.AutoResizeColumns();
-            productGrid1.AllowUserToAddRows = false;
-            productGrid1.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders);
-            productGrid1.Enabled = true;
+            productGrid.DataSource = productModel.dt;
+            productGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
+            productGrid.AutoResizeColumns();
+            productGrid.AllowUserToAddRows = false;
+            productGrid.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders);
+            productGrid.Enabled = true;
         }
 
 
@@ -165,10 +165,10 @@ namespace CWActivationUI
         {
             int count = 0;
 
-            CurrencyManager currencyManager1 = (CurrencyManager)BindingContext[dataGrid.DataSource];
+            CurrencyManager currencyManager = (CurrencyManager)BindingContext[dataGrid.DataSource];
             // Binding is suspended because the currency manager rejects hiding the row that is
             // current while binding is active.
-            currencyManager1.SuspendBinding();
+            currencyManager.SuspendBinding();
 
             foreach (DataGridViewRow dr in dataGrid.Rows)
             {
@@ -184,7 +184,7 @@ namespace CWActivationUI
                     dr.Visible = true;
                 }
             }
-            currencyManager1.ResumeBinding();
+            currencyManager.ResumeBinding();
             dataGrid.Update();
 
 
