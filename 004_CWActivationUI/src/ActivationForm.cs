@@ -25,7 +25,7 @@ namespace CWActivationUI
         private System.Drawing.Point origHelpButtonLoc;
         private System.Drawing.Point origAgreeCheckBoxLoc;
         private System.Drawing.Point origPrivacyPolicyLoc;
-        private System.Drawing.Point origAreeLabelLoc;
+        private System.Drawing.Point origAgreeLabelLoc;
         private Boolean findmyproductState = true;
         /// <summary>
         /// Vertical shift, in pixels, applied in offline mode to the controls below the product
@@ -55,7 +55,7 @@ namespace CWActivationUI
             origHelpButtonLoc = btnHelp.Location;
             origAgreeCheckBoxLoc = chkboxAgree.Location;
             origPrivacyPolicyLoc = PrivacyPolicy.Location;
-            origAreeLabelLoc = Agree_Lbl.Location;
+            origAgreeLabelLoc = Agree_Lbl.Location;
             txtEntitlementNo.Select();
             this.ActiveControl = txtEntitlementNo;
             txtEntitlementNo.Focus();
@@ -398,7 +398,7 @@ namespace CWActivationUI
             btnHelp.Location = new System.Drawing.Point(origHelpButtonLoc.X, origHelpButtonLoc.Y);
             chkboxAgree.Location = new System.Drawing.Point(origAgreeCheckBoxLoc.X, origAgreeCheckBoxLoc.Y);
             PrivacyPolicy.Location = new System.Drawing.Point(origPrivacyPolicyLoc.X, origPrivacyPolicyLoc.Y);
-            Agree_Lbl.Location = new System.Drawing.Point(origAreeLabelLoc.X, origAreeLabelLoc.Y);
+            Agree_Lbl.Location = new System.Drawing.Point(origAgreeLabelLoc.X, origAgreeLabelLoc.Y);
             productList_LBL.Show(); 
             productGrid.Show();
             Find_My_Product_Btn.Show();
@@ -415,7 +415,7 @@ namespace CWActivationUI
             btnHelp.Location = new System.Drawing.Point(origHelpButtonLoc.X, origHelpButtonLoc.Y - nRepositionOffset);
             chkboxAgree.Location = new System.Drawing.Point(origAgreeCheckBoxLoc.X, origAgreeCheckBoxLoc.Y - nRepositionOffset);
             PrivacyPolicy.Location = new System.Drawing.Point(origPrivacyPolicyLoc.X, origPrivacyPolicyLoc.Y - nRepositionOffset);
-            Agree_Lbl.Location = new System.Drawing.Point(origAreeLabelLoc.X, origAreeLabelLoc.Y - nRepositionOffset);
+            Agree_Lbl.Location = new System.Drawing.Point(origAgreeLabelLoc.X, origAgreeLabelLoc.Y - nRepositionOffset);
             productList_LBL.Hide();
             Find_My_Product_Btn.Hide();
             productGrid.Hide();

@@ -78,7 +78,7 @@ namespace CWActivationUI
                 selectAllChkBox.Show();
                 // The check state follows Select all, which starts checked on the form load. So on
                 // first load every row is checked.
-                CheckUnCkeckAll();
+                CheckUncheckAll();
                 // This applies the 20 pixel width to the checkbox column after FillData has added
                 // the data columns.
                 productGrid.Columns[0].Width = 20;
@@ -185,7 +185,7 @@ namespace CWActivationUI
 
         private void selectAllChkBox_Click(object sender, EventArgs e)
         {
-            CheckUnCkeckAll();
+            CheckUncheckAll();
             // This only changes the button when the terms are already agreed to. Otherwise it
             // leaves it disabled.
             if (!selectAllChkBox.Checked && chkboxAgree.Checked)//if user manually uncheck a check the select all button and had agree the text
@@ -197,7 +197,7 @@ namespace CWActivationUI
                 btnReactivate.Enabled = true;
             }
         }
-        private void CheckUnCkeckAll()
+        private void CheckUncheckAll()
         {
             foreach (DataGridViewRow row in productGrid.Rows)
             {
