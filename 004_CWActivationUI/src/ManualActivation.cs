@@ -351,7 +351,7 @@ namespace CWActivationUI
             lblRequestFilePath.LinkVisited = true;
         }
 
-        private void btnHelp_Click_1(object sender, EventArgs e)
+        private void btnHelp_Click(object sender, EventArgs e)
         {
 
             string topicID = "";
@@ -533,7 +533,7 @@ namespace CWActivationUI
             resources.ApplyResources(this.btnHelp, "btnHelp");
             this.btnHelp.Name = "btnHelp";
             this.btnHelp.UseVisualStyleBackColor = true;
-            this.btnHelp.Click += new System.EventHandler(this.btnHelp_Click_1);
+            this.btnHelp.Click += new System.EventHandler(this.btnHelp_Click);
             // 
             // btnActivate
             // 
