@@ -58,7 +58,7 @@ namespace Eureka
             // both fields unchanged.
             Guid guid = new Guid(new byte[] { 0x53, 0xb9, 8, 0x1f, 0x18, 0xdd, 0xb2, 0x4d, 0xb0, 11, 0x54, 0x38, 0x77, 0x5c, 0xa4, 0x9b });
             ((IConnectionPointContainer) this.m_wkConnectionPointContainer.Target).FindConnectionPoint(ref guid, out ppCP);
-            this.m_ConnectionPoint = (IConnectionPoint) ppCP;
+            this.m_ConnectionPoint = ppCP;
             // The list is created only after the lookup succeeded, so a failing lookup leaves
             // m_aEventSinkHelpers null and the next add_ tries Init again.
             this.m_aEventSinkHelpers = new ArrayList();
