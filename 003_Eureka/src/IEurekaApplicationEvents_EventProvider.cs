@@ -1101,7 +1101,7 @@ namespace Eureka
                         // for multicast delegates the invocation list, so a new delegate over the
                         // same method and target matches, while a different lambda instance or
                         // target does not.
-                        if (((helper.m_OnAllowFuncDelegate != null) && helper.m_OnAllowFuncDelegate.Equals(hOnAllowFunc)) && true)
+                        if (helper.m_OnAllowFuncDelegate != null && helper.m_OnAllowFuncDelegate.Equals(hOnAllowFunc))
                         {
                             // The helper leaves the list before Unadvise is called, which keeps
                             // the list from naming a connection that is being closed.
@@ -1159,7 +1159,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnApplicationReadyDelegate != null) && helper.m_OnApplicationReadyDelegate.Equals(hOnApplicationReady)) && true)
+                        if (helper.m_OnApplicationReadyDelegate != null && helper.m_OnApplicationReadyDelegate.Equals(hOnApplicationReady))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             // The cookie was stored on the helper by add_OnApplicationReady right
@@ -1202,7 +1202,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnCloseProjectDelegate != null) && helper.m_OnCloseProjectDelegate.Equals(hOnCloseProject)) && true)
+                        if (helper.m_OnCloseProjectDelegate != null && helper.m_OnCloseProjectDelegate.Equals(hOnCloseProject))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1247,7 +1247,7 @@ namespace Eureka
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
                         // The null check before Equals skips helpers created for other events,
                         // whose OnCollision field was never assigned.
-                        if (((helper.m_OnCollisionDelegate != null) && helper.m_OnCollisionDelegate.Equals(hOnCollision)) && true)
+                        if (helper.m_OnCollisionDelegate != null && helper.m_OnCollisionDelegate.Equals(hOnCollision))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1287,7 +1287,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnCommandDelegate != null) && helper.m_OnCommandDelegate.Equals(hOnCommand)) && true)
+                        if (helper.m_OnCommandDelegate != null && helper.m_OnCommandDelegate.Equals(hOnCommand))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1328,7 +1328,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnConnectDelegate != null) && helper.m_OnConnectDelegate.Equals(hOnConnect)) && true)
+                        if (helper.m_OnConnectDelegate != null && helper.m_OnConnectDelegate.Equals(hOnConnect))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1368,7 +1368,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnControllerFileLoadedDelegate != null) && helper.m_OnControllerFileLoadedDelegate.Equals(hOnControllerFileLoaded)) && true)
+                        if (helper.m_OnControllerFileLoadedDelegate != null && helper.m_OnControllerFileLoadedDelegate.Equals(hOnControllerFileLoaded))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1408,7 +1408,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnDigitizer3DDelegate != null) && helper.m_OnDigitizer3DDelegate.Equals(hOnDigitizer3D)) && true)
+                        if (helper.m_OnDigitizer3DDelegate != null && helper.m_OnDigitizer3DDelegate.Equals(hOnDigitizer3D))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1448,7 +1448,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnDisconnectDelegate != null) && helper.m_OnDisconnectDelegate.Equals(hOnDisconnect)) && true)
+                        if (helper.m_OnDisconnectDelegate != null && helper.m_OnDisconnectDelegate.Equals(hOnDisconnect))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1488,7 +1488,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnECamEventDelegate != null) && helper.m_OnECamEventDelegate.Equals(hOnECamEvent)) && true)
+                        if (helper.m_OnECamEventDelegate != null && helper.m_OnECamEventDelegate.Equals(hOnECamEvent))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1529,7 +1529,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnEndMaterialRemovalDelegate != null) && helper.m_OnEndMaterialRemovalDelegate.Equals(hOnEndMaterialRemoval)) && true)
+                        if (helper.m_OnEndMaterialRemovalDelegate != null && helper.m_OnEndMaterialRemovalDelegate.Equals(hOnEndMaterialRemoval))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1569,7 +1569,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnExportReportDelegate != null) && helper.m_OnExportReportDelegate.Equals(hOnExportReport)) && true)
+                        if (helper.m_OnExportReportDelegate != null && helper.m_OnExportReportDelegate.Equals(hOnExportReport))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1610,7 +1610,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnIdleDelegate != null) && helper.m_OnIdleDelegate.Equals(hOnIdle)) && true)
+                        if (helper.m_OnIdleDelegate != null && helper.m_OnIdleDelegate.Equals(hOnIdle))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1650,7 +1650,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnInitMenuDelegate != null) && helper.m_OnInitMenuDelegate.Equals(hOnInitMenu)) && true)
+                        if (helper.m_OnInitMenuDelegate != null && helper.m_OnInitMenuDelegate.Equals(hOnInitMenu))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1690,7 +1690,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnInitToolBarDelegate != null) && helper.m_OnInitToolBarDelegate.Equals(hOnInitToolBar)) && true)
+                        if (helper.m_OnInitToolBarDelegate != null && helper.m_OnInitToolBarDelegate.Equals(hOnInitToolBar))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1731,7 +1731,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnLogMessageDelegate != null) && helper.m_OnLogMessageDelegate.Equals(hOnLogMessage)) && true)
+                        if (helper.m_OnLogMessageDelegate != null && helper.m_OnLogMessageDelegate.Equals(hOnLogMessage))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1771,7 +1771,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnNewProjectDelegate != null) && helper.m_OnNewProjectDelegate.Equals(hOnNewProject)) && true)
+                        if (helper.m_OnNewProjectDelegate != null && helper.m_OnNewProjectDelegate.Equals(hOnNewProject))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1811,7 +1811,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnOpenProjectDelegate != null) && helper.m_OnOpenProjectDelegate.Equals(hOnOpenProject)) && true)
+                        if (helper.m_OnOpenProjectDelegate != null && helper.m_OnOpenProjectDelegate.Equals(hOnOpenProject))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1851,7 +1851,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnPlayListEventDelegate != null) && helper.m_OnPlayListEventDelegate.Equals(hOnPlayListEvent)) && true)
+                        if (helper.m_OnPlayListEventDelegate != null && helper.m_OnPlayListEventDelegate.Equals(hOnPlayListEvent))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1892,7 +1892,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnPostProcSaveDelegate != null) && helper.m_OnPostProcSaveDelegate.Equals(hOnPostProcSave)) && true)
+                        if (helper.m_OnPostProcSaveDelegate != null && helper.m_OnPostProcSaveDelegate.Equals(hOnPostProcSave))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1932,7 +1932,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnProgressDelegate != null) && helper.m_OnProgressDelegate.Equals(hOnProgress)) && true)
+                        if (helper.m_OnProgressDelegate != null && helper.m_OnProgressDelegate.Equals(hOnProgress))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -1972,7 +1972,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnQuitDelegate != null) && helper.m_OnQuitDelegate.Equals(hOnQuit)) && true)
+                        if (helper.m_OnQuitDelegate != null && helper.m_OnQuitDelegate.Equals(hOnQuit))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2012,7 +2012,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnRestartDelegate != null) && helper.m_OnRestartDelegate.Equals(hOnRestart)) && true)
+                        if (helper.m_OnRestartDelegate != null && helper.m_OnRestartDelegate.Equals(hOnRestart))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2052,7 +2052,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnSaveBackupDelegate != null) && helper.m_OnSaveBackupDelegate.Equals(hOnSaveBackup)) && true)
+                        if (helper.m_OnSaveBackupDelegate != null && helper.m_OnSaveBackupDelegate.Equals(hOnSaveBackup))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2092,7 +2092,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnSaveProjectDelegate != null) && helper.m_OnSaveProjectDelegate.Equals(hOnSaveProject)) && true)
+                        if (helper.m_OnSaveProjectDelegate != null && helper.m_OnSaveProjectDelegate.Equals(hOnSaveProject))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2132,7 +2132,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnSimulationEndDelegate != null) && helper.m_OnSimulationEndDelegate.Equals(hOnSimulationEnd)) && true)
+                        if (helper.m_OnSimulationEndDelegate != null && helper.m_OnSimulationEndDelegate.Equals(hOnSimulationEnd))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2172,7 +2172,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnSimulationRunningDelegate != null) && helper.m_OnSimulationRunningDelegate.Equals(hOnSimulationRunning)) && true)
+                        if (helper.m_OnSimulationRunningDelegate != null && helper.m_OnSimulationRunningDelegate.Equals(hOnSimulationRunning))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2212,7 +2212,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnSimulationTickDelegate != null) && helper.m_OnSimulationTickDelegate.Equals(hOnSimulationTick)) && true)
+                        if (helper.m_OnSimulationTickDelegate != null && helper.m_OnSimulationTickDelegate.Equals(hOnSimulationTick))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2252,7 +2252,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnStartMaterialRemovalDelegate != null) && helper.m_OnStartMaterialRemovalDelegate.Equals(hOnStartMaterialRemoval)) && true)
+                        if (helper.m_OnStartMaterialRemovalDelegate != null && helper.m_OnStartMaterialRemovalDelegate.Equals(hOnStartMaterialRemoval))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2292,7 +2292,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnUpdateCommandUIDelegate != null) && helper.m_OnUpdateCommandUIDelegate.Equals(hOnUpdateCommandUI)) && true)
+                        if (helper.m_OnUpdateCommandUIDelegate != null && helper.m_OnUpdateCommandUIDelegate.Equals(hOnUpdateCommandUI))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
@@ -2332,7 +2332,7 @@ namespace Eureka
                     for (int i = 0; i < count; i++)
                     {
                         IEurekaApplicationEvents_SinkHelper helper = (IEurekaApplicationEvents_SinkHelper) this.m_aEventSinkHelpers[i];
-                        if (((helper.m_OnUserOptionDelegate != null) && helper.m_OnUserOptionDelegate.Equals(hOnUserOption)) && true)
+                        if (helper.m_OnUserOptionDelegate != null && helper.m_OnUserOptionDelegate.Equals(hOnUserOption))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
