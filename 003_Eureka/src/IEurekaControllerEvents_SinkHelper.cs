@@ -83,27 +83,27 @@ namespace Eureka
         /// Parameters typed object come across COM as variants, so handlers receive whatever boxed
         /// value or COM object the controller supplies, unchanged.
         /// </summary>
-        public void OnToolChanged(object a)
+        public void OnToolChanged(object KineIndex)
         {
-            if (m_OnToolChangedDelegate != null) m_OnToolChangedDelegate(a);
+            if (m_OnToolChangedDelegate != null) m_OnToolChangedDelegate(KineIndex);
             return;
         }
 
-        public void OnActivateLengthCompensation(object a)
+        public void OnActivateLengthCompensation(object OffsetNumber)
         {
-            if (m_OnActivateLengthCompensationDelegate != null) m_OnActivateLengthCompensationDelegate(a);
+            if (m_OnActivateLengthCompensationDelegate != null) m_OnActivateLengthCompensationDelegate(OffsetNumber);
             return;
         }
 
-        public void OnActivateRadiusCompensation(object a)
+        public void OnActivateRadiusCompensation(object OffsetNumber)
         {
-            if (m_OnActivateRadiusCompensationDelegate != null) m_OnActivateRadiusCompensationDelegate(a);
+            if (m_OnActivateRadiusCompensationDelegate != null) m_OnActivateRadiusCompensationDelegate(OffsetNumber);
             return;
         }
 
-        public void OnSpindleChanged(object a)
+        public void OnSpindleChanged(object KineIndex)
         {
-            if (m_OnSpindleChangedDelegate != null) m_OnSpindleChangedDelegate(a);
+            if (m_OnSpindleChangedDelegate != null) m_OnSpindleChangedDelegate(KineIndex);
             return;
         }
 
@@ -119,9 +119,9 @@ namespace Eureka
             return;
         }
 
-        public void OnPostProcInsert(object a)
+        public void OnPostProcInsert(object InsertText)
         {
-            if (m_OnPostProcInsertDelegate != null) m_OnPostProcInsertDelegate(a);
+            if (m_OnPostProcInsertDelegate != null) m_OnPostProcInsertDelegate(InsertText);
             return;
         }
 
@@ -131,21 +131,21 @@ namespace Eureka
             return;
         }
 
-        public void OnPostProcFileSaved(object a)
+        public void OnPostProcFileSaved(object FilePath)
         {
-            if (m_OnPostProcFileSavedDelegate != null) m_OnPostProcFileSavedDelegate(a);
+            if (m_OnPostProcFileSavedDelegate != null) m_OnPostProcFileSavedDelegate(FilePath);
             return;
         }
 
-        public void OnPostProcStartSavingOutput(object a)
+        public void OnPostProcStartSavingOutput(object FilePath)
         {
-            if (m_OnPostProcStartSavingOutputDelegate != null) m_OnPostProcStartSavingOutputDelegate(a);
+            if (m_OnPostProcStartSavingOutputDelegate != null) m_OnPostProcStartSavingOutputDelegate(FilePath);
             return;
         }
 
-        public void OnPostProcEndSavingOutput(object a)
+        public void OnPostProcEndSavingOutput(object FilePath)
         {
-            if (m_OnPostProcEndSavingOutputDelegate != null) m_OnPostProcEndSavingOutputDelegate(a);
+            if (m_OnPostProcEndSavingOutputDelegate != null) m_OnPostProcEndSavingOutputDelegate(FilePath);
             return;
         }
 
@@ -153,9 +153,9 @@ namespace Eureka
         /// Each handler receives the arguments in the same order the controller passes them. The
         /// bool comes first and the object second, and the delegate signature must keep that order.
         /// </summary>
-        public void OnCoolingChanged(bool a, object b)
+        public void OnCoolingChanged(bool bOn, object CoolingMode)
         {
-            if (m_OnCoolingChangedDelegate != null) m_OnCoolingChangedDelegate(a, b);
+            if (m_OnCoolingChangedDelegate != null) m_OnCoolingChangedDelegate(bOn, CoolingMode);
             return;
         }
 
@@ -169,9 +169,9 @@ namespace Eureka
         /// Mixed object and string arguments are forwarded as they are; the string may be null if
         /// the controller sends none.
         /// </summary>
-        public void OnFeedrateChanged(object a, string b)
+        public void OnFeedrateChanged(object NewFeedrate, string Units)
         {
-            if (m_OnFeedrateChangedDelegate != null) m_OnFeedrateChangedDelegate(a, b);
+            if (m_OnFeedrateChangedDelegate != null) m_OnFeedrateChangedDelegate(NewFeedrate, Units);
             return;
         }
 
@@ -184,9 +184,9 @@ namespace Eureka
         /// <summary>
         /// Forwarded with both arguments unchanged and in the order received.
         /// </summary>
-        public void OnPostProcPPrint(object a, object b)
+        public void OnPostProcPPrint(object Text, object Type)
         {
-            if (m_OnPostProcPPrintDelegate != null) m_OnPostProcPPrintDelegate(a, b);
+            if (m_OnPostProcPPrintDelegate != null) m_OnPostProcPPrintDelegate(Text, Type);
             return;
         }
 
@@ -202,90 +202,90 @@ namespace Eureka
             return;
         }
 
-        public void OnParseLine(object a)
+        public void OnParseLine(object line)
         {
-            if (m_OnParseLineDelegate != null) m_OnParseLineDelegate(a);
+            if (m_OnParseLineDelegate != null) m_OnParseLineDelegate(line);
             return;
         }
 
-        public void OnPostProcProbe(object a, object b)
+        public void OnPostProcProbe(object Type, object Params)
         {
-            if (m_OnPostProcProbeDelegate != null) m_OnPostProcProbeDelegate(a, b);
+            if (m_OnPostProcProbeDelegate != null) m_OnPostProcProbeDelegate(Type, Params);
             return;
         }
 
-        public void OnPostProcTorch(bool a, object b)
+        public void OnPostProcTorch(bool bOn, object Params)
         {
-            if (m_OnPostProcTorchDelegate != null) m_OnPostProcTorchDelegate(a, b);
+            if (m_OnPostProcTorchDelegate != null) m_OnPostProcTorchDelegate(bOn, Params);
             return;
         }
 
         /// <summary>
         /// The int argument is passed through without any range check.
         /// </summary>
-        public void OnCurrentRobotObjectFrameChanged(int a)
+        public void OnCurrentRobotObjectFrameChanged(int ObjectFrameIndex)
         {
-            if (m_OnCurrentRobotObjectFrameChangedDelegate != null) m_OnCurrentRobotObjectFrameChangedDelegate(a);
+            if (m_OnCurrentRobotObjectFrameChangedDelegate != null) m_OnCurrentRobotObjectFrameChangedDelegate(ObjectFrameIndex);
             return;
         }
 
-        public void OnCurrentRobotToolFrameChanged(int a)
+        public void OnCurrentRobotToolFrameChanged(int ToolFrameIndex)
         {
-            if (m_OnCurrentRobotToolFrameChangedDelegate != null) m_OnCurrentRobotToolFrameChangedDelegate(a);
+            if (m_OnCurrentRobotToolFrameChangedDelegate != null) m_OnCurrentRobotToolFrameChangedDelegate(ToolFrameIndex);
             return;
         }
 
-        public void OnPostProcWaveling(bool a, object b)
+        public void OnPostProcWaveling(bool bOn, object Params)
         {
-            if (m_OnPostProcWavelingDelegate != null) m_OnPostProcWavelingDelegate(a, b);
+            if (m_OnPostProcWavelingDelegate != null) m_OnPostProcWavelingDelegate(bOn, Params);
             return;
         }
 
-        public void OnBeginSequence(string a, object b)
+        public void OnBeginSequence(string Name, object Params)
         {
-            if (m_OnBeginSequenceDelegate != null) m_OnBeginSequenceDelegate(a, b);
+            if (m_OnBeginSequenceDelegate != null) m_OnBeginSequenceDelegate(Name, Params);
             return;
         }
 
-        public void OnEndSequence(string a, object b)
+        public void OnEndSequence(string Name, object Params)
         {
-            if (m_OnEndSequenceDelegate != null) m_OnEndSequenceDelegate(a, b);
+            if (m_OnEndSequenceDelegate != null) m_OnEndSequenceDelegate(Name, Params);
             return;
         }
 
-        public void OnPostProcTrans(object a)
+        public void OnPostProcTrans(object T)
         {
-            if (m_OnPostProcTransDelegate != null) m_OnPostProcTransDelegate(a);
+            if (m_OnPostProcTransDelegate != null) m_OnPostProcTransDelegate(T);
             return;
         }
 
-        public void OnComment(string a)
+        public void OnComment(string Text)
         {
-            if (m_OnCommentDelegate != null) m_OnCommentDelegate(a);
+            if (m_OnCommentDelegate != null) m_OnCommentDelegate(Text);
             return;
         }
 
-        public void OnNozzleChanged(object a)
+        public void OnNozzleChanged(object KineIndex)
         {
-            if (m_OnNozzleChangedDelegate != null) m_OnNozzleChangedDelegate(a);
+            if (m_OnNozzleChangedDelegate != null) m_OnNozzleChangedDelegate(KineIndex);
             return;
         }
 
         /// <summary>
         /// Three arguments are forwarded in order: the bool first, then the two objects.
         /// </summary>
-        public void OnPostProcTlcor(bool a, object b, object c)
+        public void OnPostProcTlcor(bool Activate, object T, object Params)
         {
-            if (m_OnPostProcTlcorDelegate != null) m_OnPostProcTlcorDelegate(a, b, c);
+            if (m_OnPostProcTlcorDelegate != null) m_OnPostProcTlcorDelegate(Activate, T, Params);
             return;
         }
 
         /// <summary>
         /// The bool, then the int, then the object are forwarded in order.
         /// </summary>
-        public void OnPostProcCutcom(bool a, int b, object c)
+        public void OnPostProcCutcom(bool Activate, int Side, object Params)
         {
-            if (m_OnPostProcCutcomDelegate != null) m_OnPostProcCutcomDelegate(a, b, c);
+            if (m_OnPostProcCutcomDelegate != null) m_OnPostProcCutcomDelegate(Activate, Side, Params);
             return;
         }
 
@@ -293,18 +293,18 @@ namespace Eureka
         /// Both ints and the double are passed through exactly as received, with no conversion or
         /// validation.
         /// </summary>
-        public void OnPostProcDelay(int a, int b, double c)
+        public void OnPostProcDelay(int DelayType, int Unit, double Value)
         {
-            if (m_OnPostProcDelayDelegate != null) m_OnPostProcDelayDelegate(a, b, c);
+            if (m_OnPostProcDelayDelegate != null) m_OnPostProcDelayDelegate(DelayType, Unit, Value);
             return;
         }
 
         /// <summary>
         /// The int comes first and the object second, forwarded in that order.
         /// </summary>
-        public void OnPostProcCsys(int a, object b)
+        public void OnPostProcCsys(int Index, object T)
         {
-            if (m_OnPostProcCsysDelegate != null) m_OnPostProcCsysDelegate(a, b);
+            if (m_OnPostProcCsysDelegate != null) m_OnPostProcCsysDelegate(Index, T);
             return;
         }
 
