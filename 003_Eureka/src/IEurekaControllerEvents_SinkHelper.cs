@@ -1,8 +1,4 @@
 using System.Runtime.InteropServices;
-using System.Runtime.InteropServices.ComTypes;
-using System.Reflection.Emit;
-using System.Security.Permissions;
-using System.Runtime.Remoting.Proxies;
 
 namespace Eureka
 {
