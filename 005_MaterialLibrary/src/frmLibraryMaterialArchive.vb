@@ -114,9 +114,9 @@ Public Class frmLibraryMaterialArchive
 
                 ' Get translators and operation names
                 Dim machineTranslator As MachineDutiesTranslator = New MachineDutiesTranslator(api)
-                Dim machineOps As Dictionary(Of String, Long) = machineTranslator.CreateDictionary()
-                Dim matrxTranslator As MaterialToolNamesTranslator = New MaterialToolNamesTranslator(api)
-                Dim speedMatrixNames As Dictionary(Of String, Long) = matrxTranslator.CreateDictionary()
+                Dim machineDictionary As Dictionary(Of String, Long) = machineTranslator.CreateDictionary()
+                Dim toolTranslator As MaterialToolNamesTranslator = New MaterialToolNamesTranslator(api)
+                Dim toolDictionary As Dictionary(Of String, Long) = toolTranslator.CreateDictionary()
 
                 ' Set up a progress reporter
                 Dim progress As IProgress(Of MaterialLibraryCOM.Models.ProgressHolder) =
@@ -129,7 +129,7 @@ Public Class frmLibraryMaterialArchive
                 .Show()
                 ' Any exception from the background work is raised again at this Await and handled
                 ' by the Catch.
-                Await Task.Run(Sub() FeedsSpeedsService.importSFData(progress, False, MessageStatusUpdateImportProgress, machineOps, speedMatrixNames))
+                Await Task.Run(Sub() FeedsSpeedsService.importSFData(progress, False, MessageStatusUpdateImportProgress, machineDictionary, toolDictionary))
                 success = True
                 .UpdateProgress(100, MessageImportComplete.Replace("@CommonName", matName))
                 .Close()
