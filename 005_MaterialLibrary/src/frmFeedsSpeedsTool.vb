@@ -119,7 +119,7 @@ Public Class frmFeedsSpeedsTool
     ''' Only an empty name is rejected. In delete mode the box is prefilled, so this check only
     ''' matters when adding.
     ''' </summary>
-    Private Async Sub btnCreate_Click(sender As Object, e As EventArgs) Handles btnAction.Click
+    Private Async Sub btnAction_Click(sender As Object, e As EventArgs) Handles btnAction.Click
         If txtToolName.Text = "" Then
             MsgBox(ValidationBlankName, MsgBoxStyle.Critical)
             txtToolName.Focus()
@@ -134,28 +134,28 @@ Public Class frmFeedsSpeedsTool
         Dim globalDuty = (chkGlobalDuty.CheckState = CheckState.Checked)
         Dim passMachineDutyID = If(globalDuty, 0, machineDutyID)
 
-        Dim progress = New ProgressStatus()
+        Dim progressWindow = New ProgressStatus()
         ' Progress captures the UI thread here, so reports raised inside Task.Run update the
         ' ProgressStatus window on that thread.
-        Dim updator As New Progress(Of ProgressHolder)(Sub(value)
-                                                            progress.UpdateProgress(value.progress, value.status)
-                                                        End Sub)
+        Dim progress As New Progress(Of ProgressHolder)(Sub(value)
+                                                           progressWindow.UpdateProgress(value.progress, value.status)
+                                                       End Sub)
 
         If AddTool Then
             ' Disabling the form blocks a second click while the background task runs.
             Me.Enabled = False
-            progress.Show()
+            progressWindow.Show()
             Try
-                Await Task.Run(Sub() MaterialFeedSpeedService.AddTool(originalToolNameID, txtToolName.Text, passMaterialID, passMachineDutyID, opID, updator, MessageProgressToolAdd))
+                Await Task.Run(Sub() MaterialFeedSpeedService.AddTool(originalToolNameID, txtToolName.Text, passMaterialID, passMachineDutyID, opID, progress, MessageProgressToolAdd))
             Catch ex As Exception
                 ' A failure is reported and the dialog stays open.
                 Me.Enabled = True
-                progress.Close()
+                progressWindow.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 Return
             End Try
             Me.Enabled = True
-            progress.Close()
+            progressWindow.Close()
 
             MsgBox(MessageSuccess)
 
@@ -164,18 +164,18 @@ Public Class frmFeedsSpeedsTool
             ' Answering No leaves the dialog open with nothing changed.
             If MsgBox(MessageWarningDelete, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Me.Enabled = False
-                progress.Show()
+                progressWindow.Show()
                 ' DeleteTool takes the material ID first, unlike AddTool; keep the argument order.
                 Try
-                    Await Task.Run(Sub() MaterialFeedSpeedService.DeleteTool(passMaterialID, originalToolNameID, passMachineDutyID, opID, updator, MessageProgressToolDelete))
+                    Await Task.Run(Sub() MaterialFeedSpeedService.DeleteTool(passMaterialID, originalToolNameID, passMachineDutyID, opID, progress, MessageProgressToolDelete))
                 Catch ex As Exception
                     Me.Enabled = True
-                    progress.Close()
+                    progressWindow.Close()
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                     Return
                 End Try
                 Me.Enabled = True
-                progress.Close()
+                progressWindow.Close()
 
                 MsgBox(MessageSuccess)
 
