@@ -50,7 +50,7 @@ Public Class frmFeedsSpeedsGlobalChange
         nudChangeFeed.Value = If(nudChangeFeed.Minimum > nudChangeFeed.Value - CDec(10), nudChangeFeed.Minimum, nudChangeFeed.Value - CDec(10))
     End Sub
 
-    Private Sub btnCreate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
+    Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         PerformGlobalUpdate()
         ' The form closes whether or not the update succeeded.
         Me.Close()

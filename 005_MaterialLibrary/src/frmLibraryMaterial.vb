@@ -523,7 +523,7 @@ Public Class frmLibraryMaterial
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSettings.Click
+    Private Sub tsbSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSettings.Click
         OpenPreferences()
     End Sub
 
