@@ -5,17 +5,17 @@ Public Class FileUtils
     ''' </summary>
     Public Shared Function SelectFile(title As String, initialDir As String, filter As String) As String
         Dim fileName = ""
-        Using ofdExcelFile As New OpenFileDialog()
-            ofdExcelFile.Title = title
-            ofdExcelFile.InitialDirectory = initialDir
-            ofdExcelFile.Filter = filter
-            ofdExcelFile.FilterIndex = 2
-            ofdExcelFile.RestoreDirectory = True
-            ofdExcelFile.Multiselect = False
+        Using ofdFile As New OpenFileDialog()
+            ofdFile.Title = title
+            ofdFile.InitialDirectory = initialDir
+            ofdFile.Filter = filter
+            ofdFile.FilterIndex = 2
+            ofdFile.RestoreDirectory = True
+            ofdFile.Multiselect = False
             fileName = ""
 
-            If (ofdExcelFile.ShowDialog() = DialogResult.OK) Then
-                fileName = ofdExcelFile.FileName
+            If (ofdFile.ShowDialog() = DialogResult.OK) Then
+                fileName = ofdFile.FileName
 
             End If
 
