@@ -85,19 +85,19 @@ Public Class frmUserPreferences
 
     Private Sub btnBrowse_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
         ' An empty start folder is passed when no path is set.
-        Dim d As String = ""
+        Dim startFolder As String = ""
 
         ' if the path already has been set
         If Not String.IsNullOrWhiteSpace(tbDatabasePath.Text) Then
             ' get the directory portion of the path
-            d = System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(tbDatabasePath.Text))
+            startFolder = System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(tbDatabasePath.Text))
         End If
 
         ' With the default name the filter reads "Materials Database (*.meb)|*.meb".
-        Dim s As String = FileUtils.SelectFile(FileSelectTitle, d, FileTypeName & " (*.meb)|*.meb")
+        Dim selectedFile As String = FileUtils.SelectFile(FileSelectTitle, startFolder, FileTypeName & " (*.meb)|*.meb")
         ' A blank result leaves the current path unchanged.
-        If Not String.IsNullOrWhiteSpace(s) Then
-            tbDatabasePath.Text = s
+        If Not String.IsNullOrWhiteSpace(selectedFile) Then
+            tbDatabasePath.Text = selectedFile
         End If
     End Sub
 
