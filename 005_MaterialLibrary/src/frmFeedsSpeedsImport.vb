@@ -86,15 +86,15 @@ Public Class frmFeedsSpeedsImport
                 Me.Enabled = False
 
                 ' setup the progress
-                Dim p As New Progress(Of ProgressHolder)(Sub(value) progressForm.UpdateProgress(value.progress, value.status))
+                Dim progress As New Progress(Of ProgressHolder)(Sub(value) progressForm.UpdateProgress(value.progress, value.status))
 
                 ' show the progress window
                 progressForm.Show()
 
-                Dim ims As New ImportMaterialsService()
+                Dim importService As New ImportMaterialsService()
 
                 ' execute in a background thread
-                Dim openTask = Task.Run(Sub() ims.LoadMaterialMDBFile(databasePath, p, MessageStatusUpdateImportProgress))
+                Dim openTask = Task.Run(Sub() importService.LoadMaterialMDBFile(databasePath, progress, MessageStatusUpdateImportProgress))
 
                 ' wait for the async task(s) to finish
                 Await openTask
