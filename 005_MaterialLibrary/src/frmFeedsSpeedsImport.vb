@@ -1,6 +1,5 @@
 Imports MaterialLibraryCOM
 Imports MaterialLibraryCOM.Models
-Imports GlobalUtils
 Imports System.Data.Common
 Imports System.Data.OleDb
 Imports System.Data.SQLite
