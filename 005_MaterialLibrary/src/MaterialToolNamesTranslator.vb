@@ -30,15 +30,15 @@ Public Class MaterialToolNamesTranslator
     ''' </summary>
     Public Function CreateDictionary() As Dictionary(Of String, Long)
         ' Keys are names, values are Ids
-        Dim x As Dictionary(Of String, String) = GetAllValues(NodeName, FieldIDKey)
+        Dim namesByID As Dictionary(Of String, String) = GetAllValues(NodeName, FieldIDKey)
 
-        Dim i As New Dictionary(Of String, Long)
-        For Each keyValuePair In x
-            i.Add(keyValuePair.Value, Long.Parse(keyValuePair.Key))
+        Dim idsByName As New Dictionary(Of String, Long)
+        For Each keyValuePair In namesByID
+            idsByName.Add(keyValuePair.Value, Long.Parse(keyValuePair.Key))
         Next
 
 
-        Return i
+        Return idsByName
     End Function
 
 End Class

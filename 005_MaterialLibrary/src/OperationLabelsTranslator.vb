@@ -33,8 +33,8 @@ Public Class OperationLabelsTranslator
         Dim ds As DataSet = MaterialFeedSpeedService.GetAllMaterialSFOpLabels()
         ' These must match the five label columns in the DataSet and the properties set in
         ' TranslateLabels.
-        Dim x As String() = {"Label1", "Label2", "Label3", "Label4", "Label5"}
-        Return CreateNewLanguageFileAdvanced(language, ds, x)
+        Dim labelColumns As String() = {"Label1", "Label2", "Label3", "Label4", "Label5"}
+        Return CreateNewLanguageFileAdvanced(language, ds, labelColumns)
     End Function
 
     ''' <summary>
