@@ -56,11 +56,11 @@ Public Class frmFeedsSpeedsAxialEdit
         ' Expects at least one row. The string values are converted to Decimal, and a stored value
         ' above the designer maximum of 1000 would be rejected by the control.
         If axialMeasureID > 0L Then
-            Dim dt As DataSet
-            dt = MaterialFeedSpeedService.GetAxialDOC(axialMeasureID)
+            Dim ds As DataSet
+            ds = MaterialFeedSpeedService.GetAxialDOC(axialMeasureID)
             'this should return only one record.. THis value is for editing.
-            Me.nudAxialPercentBuried.Value = dt.Tables(0).Rows(0).Item("AxialPercentBuried").ToString
-            Me.nudFeedRatePercent.Value = dt.Tables(0).Rows(0).Item("FeedRatePercent").ToString
+            Me.nudAxialPercentBuried.Value = ds.Tables(0).Rows(0).Item("AxialPercentBuried").ToString
+            Me.nudFeedRatePercent.Value = ds.Tables(0).Rows(0).Item("FeedRatePercent").ToString
             Me.nudAxialPercentBuried.Select()
             nudAxialPercentBuried.Select(0, nudAxialPercentBuried.ToString.Length)
 
@@ -87,18 +87,18 @@ Public Class frmFeedsSpeedsAxialEdit
             Exit Sub
         End If
 
-        Dim xAxialPercentBuried As Decimal = nudAxialPercentBuried.Value
-        Dim xFeedRatePercent As Decimal = nudFeedRatePercent.Value
+        Dim axialPercentBuried As Decimal = nudAxialPercentBuried.Value
+        Dim feedRatePercent As Decimal = nudFeedRatePercent.Value
 
         'Check for insert or update
         If axialMeasureID = 0L Then
-            MaterialFeedSpeedService.AddAxialDOC(MaterialID, ToolNameID, MachineDutyID, OpID, xAxialPercentBuried, xFeedRatePercent)
+            MaterialFeedSpeedService.AddAxialDOC(MaterialID, ToolNameID, MachineDutyID, OpID, axialPercentBuried, feedRatePercent)
         Else
             If axialMeasureID > 0L Then
                 If MaterialID = 0 Or ToolNameID = 0 Or MachineDutyID = 0 Then
-                    MaterialFeedSpeedService.UpdateAxialDOC(axialMeasureID, MaterialID, ToolNameID, MachineDutyID, OpID, xAxialPercentBuried, xFeedRatePercent)
+                    MaterialFeedSpeedService.UpdateAxialDOC(axialMeasureID, MaterialID, ToolNameID, MachineDutyID, OpID, axialPercentBuried, feedRatePercent)
                 Else
-                    MaterialFeedSpeedService.UpdateAxialDOC(axialMeasureID, xAxialPercentBuried, xFeedRatePercent)
+                    MaterialFeedSpeedService.UpdateAxialDOC(axialMeasureID, axialPercentBuried, feedRatePercent)
                 End If
 
             End If
