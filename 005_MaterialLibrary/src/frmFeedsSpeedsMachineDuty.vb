@@ -64,17 +64,17 @@ Public Class frmFeedsSpeedsMachineDuty
         End If
 
         'Setup new status window
-        Dim ps As New ProgressStatus()
+        Dim progressWindow As New ProgressStatus()
         ' The Progress is created on the UI thread, so callbacks from the background task run
         ' there and can update the status window.
         Dim progress = New Progress(Of ProgressHolder)(Sub(value)
-                                                           ps.UpdateProgress(value.progress, value.status)
+                                                           progressWindow.UpdateProgress(value.progress, value.status)
                                                        End Sub)
 
         If AddClass = True Then
             ' Answering No leaves the dialog open with the name kept.
             If MsgBox(MessageConfirmAdd, vbYesNo) = vbYes Then
-                Dim msvc As New MaterialFeedSpeedService()
+                Dim service As New MaterialFeedSpeedService()
                 Dim added As Boolean = False
 
                 '----------------------------
@@ -84,11 +84,11 @@ Public Class frmFeedsSpeedsMachineDuty
                     ' Disabling the form blocks a second Create click or edits while the copy
                     ' runs.
                     Me.Enabled = False
-                    ps.Show()
+                    progressWindow.Show()
 
                     ' Task.Run keeps the UI responsive. Exceptions thrown by AddDutyClass
                     ' resurface at Await and are caught below.
-                    Await Task.Run(Sub() msvc.AddDutyClass(txtClassName.Text, machineDutyID, progress, MessageStatusDuplicateDutyProgress))
+                    Await Task.Run(Sub() service.AddDutyClass(txtClassName.Text, machineDutyID, progress, MessageStatusDuplicateDutyProgress))
                     added = True
                 Catch ex As Exception
                     MsgBox(MessageWarningFailedAdd, vbExclamation)
@@ -97,7 +97,7 @@ Public Class frmFeedsSpeedsMachineDuty
                 ' Reached after either success or a caught failure, so the form is always
                 ' re-enabled and the status window closed. After a failure the dialog stays open.
                 Me.Enabled = True
-                ps.Close()
+                progressWindow.Close()
                 If added Then
                     MsgBox(MessageSuccessAdd)
                     Me.Close() 'close form
