@@ -261,25 +261,25 @@ Public Class frmLibraryMaterial
     End Sub
 
     Private Sub tsNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNew.Click
-        Dim iShop As Integer
+        Dim classID As Integer
         Dim myFrmLibMatAdd As frmLibraryMaterialAdd
 
-        ' Tree levels are 0 root, 1 shop (Tag is the shop ID), 2 material (Tag is the material
-        ' ID), 3 stock under a material. With the root or no node selected the shop defaults to 1.
-        iShop = 1
+        ' Tree levels are 0 root, 1 class (Tag is the class ID), 2 material (Tag is the material
+        ' ID), 3 stock under a material. With the root or no node selected the class defaults to 1.
+        classID = 1
 
         If Me.tvMaterial.SelectedNode?.Level = 1 Then
-            iShop = CInt(Me.tvMaterial.SelectedNode.Tag)
+            classID = CInt(Me.tvMaterial.SelectedNode.Tag)
         End If
         If Me.tvMaterial.SelectedNode?.Level = 2 Then
-            iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Tag)
+            classID = CInt(Me.tvMaterial.SelectedNode.Parent.Tag)
         End If
         If Me.tvMaterial.SelectedNode?.Level = 3 Then
-            iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Parent.Tag)
+            classID = CInt(Me.tvMaterial.SelectedNode.Parent.Parent.Tag)
         End If
 
         ' Editing passes the material's Tag as the first argument where adding passes 0.
-        myFrmLibMatAdd = New frmLibraryMaterialAdd(0, iShop, 0)
+        myFrmLibMatAdd = New frmLibraryMaterialAdd(0, classID, 0)
         myFrmLibMatAdd.ShowDialog()
         myFrmLibMatAdd.Dispose()
         fillPage()
@@ -291,7 +291,7 @@ Public Class frmLibraryMaterial
         If SharedStructures.userSettings.RoleID = 1 Then
             MsgBox(MessageWarningDeleteAsAdmin, MsgBoxStyle.Exclamation)
         Else
-            ' Only level-2 nodes carry a material ID, so selecting a shop or stock node shows the
+            ' Only level-2 nodes carry a material ID, so selecting a class or stock node shows the
             ' select-a-material warning.
             If Me.tvMaterial.SelectedNode?.Level = 2 Then
                 If MsgBox(MessageConfirmDelete, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -308,7 +308,7 @@ Public Class frmLibraryMaterial
         Dim myFrmFeedsSpeeds As frmFeedsSpeeds
         Dim MatID As Integer = 0
         If Me.tvMaterial.SelectedNode IsNot Nothing Then
-            ' Root and shop levels pass 0. A stock node passes its parent material's ID.
+            ' Root and class levels pass 0. A stock node passes its parent material's ID.
             If Me.tvMaterial.SelectedNode.Level < 2 Then
                 MatID = 0
             End If
@@ -329,21 +329,21 @@ Public Class frmLibraryMaterial
 
     Private Sub tsmAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAdd.Click
         If Me.tvMaterial.SelectedNode IsNot Nothing Then
-            ' The root is excluded here, so the default shop 0 is used only if a level outside 1
+            ' The root is excluded here, so the default class 0 is used only if a level outside 1
             ' to 3 is selected.
             If Me.tvMaterial.SelectedNode.Level <> 0 Then
                 Dim myFrmLibMatAdd As frmLibraryMaterialAdd
-                Dim iShop As Integer = 0
+                Dim classID As Integer = 0
                 If Me.tvMaterial.SelectedNode.Level = 1 Then
-                    iShop = CInt(Me.tvMaterial.SelectedNode.Tag)
+                    classID = CInt(Me.tvMaterial.SelectedNode.Tag)
                 End If
                 If Me.tvMaterial.SelectedNode.Level = 2 Then
-                    iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Tag)
+                    classID = CInt(Me.tvMaterial.SelectedNode.Parent.Tag)
                 End If
                 If Me.tvMaterial.SelectedNode.Level = 3 Then
-                    iShop = CInt(Me.tvMaterial.SelectedNode.Parent.Parent.Tag)
+                    classID = CInt(Me.tvMaterial.SelectedNode.Parent.Parent.Tag)
                 End If
-                myFrmLibMatAdd = New frmLibraryMaterialAdd(0, iShop, 0)
+                myFrmLibMatAdd = New frmLibraryMaterialAdd(0, classID, 0)
                 myFrmLibMatAdd.ShowDialog()
                 myFrmLibMatAdd.Dispose()
                 fillPage()
