@@ -195,7 +195,7 @@ Public Class frmLibraryMaterial
         wasApplicationSetting = api.ApplicationSetting
         For Each measure As String In parameters.Where(Function(arg) arg.IndexOf("/") >= 0 Or arg.IndexOf("\") >= 0)
             SetArgUnits(measure)
-            SetArgAppDomain(measure)
+            SetArgApplication(measure)
         Next
         Dim command = ""
         Try
@@ -235,7 +235,7 @@ Public Class frmLibraryMaterial
         Return measure
     End Function
 
-    Private Function SetArgAppDomain(ByVal value As String) As String
+    Private Function SetArgApplication(ByVal value As String) As String
         If Not String.IsNullOrWhiteSpace(value) Then
             ' Same switch handling as SetArgUnits: strip the first character and lower-case the
             ' rest before matching.
