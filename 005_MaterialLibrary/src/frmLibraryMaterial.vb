@@ -193,9 +193,9 @@ Public Class frmLibraryMaterial
         ' whichever a switch changed.
         wasMetricMode = api.MetricMode
         wasApplicationSetting = api.ApplicationSetting
-        For Each measure As String In parameters.Where(Function(arg) arg.IndexOf("/") >= 0 Or arg.IndexOf("\") >= 0)
-            SetArgUnits(measure)
-            SetArgApplication(measure)
+        For Each argument As String In parameters.Where(Function(arg) arg.IndexOf("/") >= 0 Or arg.IndexOf("\") >= 0)
+            SetArgUnits(argument)
+            SetArgApplication(argument)
         Next
         Dim command = ""
         Try
