@@ -12,23 +12,23 @@ Public Class HelpTranslator
     ''' </summary>
     Private HelpFileName = "help.chm"
 
-    Private HelpFile As LanguageTranslator
+    Private Translator As LanguageTranslator
 
     Public Sub New(api As APIUtils)
         ' The language is read once here, so a later language change needs a new instance.
-        HelpFile = New LanguageTranslator(api.baseLangPath, api.Language, "")
+        Translator = New LanguageTranslator(api.baseLangPath, api.Language, "")
     End Sub
 
     Public Sub OpenHelp(parent As Control, articleName As String)
 
-        Dim helpfilePath As String = Path.Combine(HelpFile.LanguageFilesPath, HelpFileName)
+        Dim helpfilePath As String = Path.Combine(Translator.LanguageFilesPath, HelpFileName)
 
         ' articleName is matched against the keyword index of the help file.
         Help.ShowHelp(parent, helpfilePath, HelpNavigator.KeywordIndex, articleName)
     End Sub
 
     Public Function GetHelpFilePath() As String
-        Return Path.Combine(HelpFile.LanguageFilesPath, HelpFileName)
+        Return Path.Combine(Translator.LanguageFilesPath, HelpFileName)
     End Function
 
 
