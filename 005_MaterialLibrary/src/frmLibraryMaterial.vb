@@ -586,7 +586,7 @@ Public Class frmLibraryMaterial
                 'pass control to loop through import list of materials.
                 Me.Cursor = Cursors.WaitCursor
                 Me.SuspendLayout()
-                oldText = Me.tsbImport.Text.ToString
+                oldText = Me.tsbImport.Text
                 ' The button is disabled while the import runs so a second import cannot start.
                 ' oldText restores the translated caption afterwards.
                 Me.tsbImport.Enabled = False
