@@ -93,10 +93,7 @@ Public Class frmFeedsSpeedsImport
                 Dim importService As New ImportMaterialsService()
 
                 ' execute in a background thread
-                Dim openTask = Task.Run(Sub() importService.LoadMaterialMDBFile(databasePath, progress, MessageStatusUpdateImportProgress))
-
-                ' wait for the async task(s) to finish
-                Await openTask
+                Await Task.Run(Sub() importService.LoadMaterialMDBFile(databasePath, progress, MessageStatusUpdateImportProgress))
 
                 ' report we complete
                 progressForm.UpdateProgress(100, MessageImportComplete)
